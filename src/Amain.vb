@@ -103,9 +103,6 @@ Module Amain
         MyQj.全局图P.X = MyQj.全局图P.Y * 1.2
 
         MyQj.MePath = My.Application.Info.DirectoryPath & "\"
-        '---->正式版用上边的
-        '!---debug2
-        MyQj.MePath = "C:\D盘\题目输入集合\网络讲义\"
 
         ' Every data path below is built on MePath, so MePath must end with a backslash.
         MyQjF.文件目录 = MyQj.MePath & "res\"

@@ -22,7 +22,7 @@ Public Class Form落子输入
             格子数 = My终点.X - My起点.X + 1
         End If
 
-        自动确定棋子像素 = Meltafen.YuClass.全局变量Screen.Y * 0.85 / 格子数
+        自动确定棋子像素 = Yu.YuClass.全局变量Screen.Y * 0.85 / 格子数
     End Function
     Private Sub 界面准备()
         My棋盘大小 = MyT.Size
@@ -45,7 +45,7 @@ Public Class Form落子输入
 
         Me.Location = New Point(0, 0)
 
-        Me.Location = Meltafen.YuClass.定位在屏幕中央(Me.Width, Me.Height)
+        Me.Location = Yu.YuClass.定位在屏幕中央(Me.Width, Me.Height)
         Me.PictureBox1.Location = New Point(0, 0)
 
     End Sub

@@ -37,20 +37,20 @@ Public Class Form讲义演示_
     Private Sub Form讲义演示__Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is kept at 16:9 and fits inside the screen. For example, a 1280 by 1024 screen
         ' has a ratio of 1.25, below 16/9, so the form becomes 1280 by 720.
-        If Meltafen.YuClass.全局变量Screen.X / Meltafen.YuClass.全局变量Screen.Y < 16 / 9 Then
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.X, Meltafen.YuClass.全局变量Screen.X * 9 / 16)
+        If Yu.YuClass.全局变量Screen.X / Yu.YuClass.全局变量Screen.Y < 16 / 9 Then
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.X, Yu.YuClass.全局变量Screen.X * 9 / 16)
         Else
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.Y * 16 / 9, Meltafen.YuClass.全局变量Screen.Y)
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.Y * 16 / 9, Yu.YuClass.全局变量Screen.Y)
         End If
         ' Centres the 16:9 form, leaving equal bands on the two sides that do not fit.
-        Me.Location = New Point((Meltafen.YuClass.全局变量Screen.X - Me.Width) / 2, (Meltafen.YuClass.全局变量Screen.Y - Me.Height) / 2)
+        Me.Location = New Point((Yu.YuClass.全局变量Screen.X - Me.Width) / 2, (Yu.YuClass.全局变量Screen.Y - Me.Height) / 2)
     End Sub
 
     Public Sub 开始(ByVal H As Integer)
-        If Meltafen.YuClass.全局变量Screen.X / Meltafen.YuClass.全局变量Screen.Y < 16 / 9 Then
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.X, Meltafen.YuClass.全局变量Screen.X * 9 / 16)
+        If Yu.YuClass.全局变量Screen.X / Yu.YuClass.全局变量Screen.Y < 16 / 9 Then
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.X, Yu.YuClass.全局变量Screen.X * 9 / 16)
         Else
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.Y * 16 / 9, Meltafen.YuClass.全局变量Screen.Y)
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.Y * 16 / 9, Yu.YuClass.全局变量Screen.Y)
         End If
         MyH = H
         MyT = New SH.讲义题(Amain.MyQj.当前库_.题J(MyH))
@@ -124,10 +124,10 @@ Public Class Form讲义演示_
             ' Switching to page mode redraws the current page with every layer shown.
             Is整页 = True
             层最后()
-            Meltafen.YuClass.GetMsg("切换为【翻页】模式", 0)
+            Yu.YuClass.GetMsg("切换为【翻页】模式", 0)
         Else
             Is整页 = False
-            Meltafen.YuClass.GetMsg("切换为【翻层】模式", 0)
+            Yu.YuClass.GetMsg("切换为【翻层】模式", 0)
         End If
     End Sub
 
@@ -213,7 +213,7 @@ Public Class Form讲义演示_
             Myzz = MyT.起步层次
             MyT.显示(PictureBox1, Myzz, False, False)
         Else
-            Meltafen.YuClass.GetMsg("最后一页啦", 0)
+            Yu.YuClass.GetMsg("最后一页啦", 0)
         End If
     End Sub
 
@@ -224,7 +224,7 @@ Public Class Form讲义演示_
             Myzz = MyT.起步层次
             MyT.显示(PictureBox1, Myzz, False, False)
         Else
-            Meltafen.YuClass.GetMsg("第一页啦", 0)
+            Yu.YuClass.GetMsg("第一页啦", 0)
         End If
     End Sub
 

@@ -154,7 +154,7 @@ Partial Public Class Form讲义题输入
         ' The text may not contain #, ! or $. The box is shown again with the rejected text until
         ' none are left.
         Do While str.IndexOf("#") > -1 Or str.IndexOf("!") > -1 Or str.IndexOf("$") > -1
-            Meltafen.YuClass.GetMsg("不能含有#!$字符", 0)
+            Yu.YuClass.GetMsg("不能含有#!$字符", 0)
             str = InputBox("请输入重新文字", "讲义输入程序", str)
         Loop
 
@@ -263,23 +263,23 @@ Partial Public Class Form讲义题输入
         ElseIf My棋子状态 = 10000 Then
         ElseIf kgg(P.X, P.Y) <> 0 Then
         ElseIf My棋子状态 = 10002 Then
-            q = MyqP.添加一子(P.X, P.Y, 10002)
+            Call MyqP.添加一子(P.X, P.Y, 10002)
             MyqP.重画改变(kgg, 我的棋盘)
             改变鼠标()
             Is修改过 = True
         ElseIf My棋子状态 = 10001 Then
-            q = MyqP.添加一子(P.X, P.Y, 10001)
+            Call MyqP.添加一子(P.X, P.Y, 10001)
             MyqP.重画改变(kgg, 我的棋盘)
             改变鼠标()
             Is修改过 = True
         ElseIf My棋子状态 < -100 Then  '设置数字
-            q = MyqP.添加一子(P.X, P.Y, My棋子状态)
+            Call MyqP.添加一子(P.X, P.Y, My棋子状态)
             Is修改过 = True
             MyqP.重画改变(kgg, 我的棋盘)
             改变鼠标()
         Else   '普通子
             If MyqP.QP(1).IsHave(P.X, P.Y) = False Then  '如果不是白子
-                q = MyqP.添加一子(P.X, P.Y, My棋子状态)
+                Call MyqP.添加一子(P.X, P.Y, My棋子状态)
                 Is修改过 = True
                 MyqP.重画改变(kgg, 我的棋盘)
                 改变鼠标()
@@ -453,7 +453,7 @@ Partial Public Class Form讲义题输入
         i = MyQj.当前题_.Get最小空位置(1)
         ' 0 means every text slot is taken.
         If i = 0 Then
-            Meltafen.YuClass.GetMsg("最多10个文字串", 0)
+            Yu.YuClass.GetMsg("最多10个文字串", 0)
             Exit Sub
         End If
         MyQj.当前题_.串(i) = MyQjF.JJ串.Copy
@@ -475,7 +475,7 @@ Partial Public Class Form讲义题输入
         i = MyQj.当前题_.Get最小空位置(2)
         ' 0 means every board slot is taken.
         If i = 0 Then
-            Meltafen.YuClass.GetMsg("最多6个围棋图", 0)
+            Yu.YuClass.GetMsg("最多6个围棋图", 0)
             Exit Sub
         End If
         MyQj.当前题_.棋(i) = MyQjF.JJ棋.Copy
@@ -558,7 +558,7 @@ Partial Public Class Form讲义题输入
 
         ' The board cannot shrink below the highest point used by moves or solutions.
         If MySize < MyqP.Get落子解答最大Size Then
-            Meltafen.YuClass.GetMsg("落子或解答中有大数，调整失败！", 0)
+            Yu.YuClass.GetMsg("落子或解答中有大数，调整失败！", 0)
             Exit Sub
         End If
 

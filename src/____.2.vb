@@ -11,13 +11,13 @@ Partial Public Class Form讲义题输入
     Private Sub Form讲义题输入_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The form is fitted to 16:9 inside the screen. Example: on a 1920x1200 screen (ratio 1.6)
         ' the form is 1920x1080. On a 2560x1080 screen it is also 1920x1080.
-        If Meltafen.YuClass.全局变量Screen.X / Meltafen.YuClass.全局变量Screen.Y < (16 / 9) Then
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.X, Meltafen.YuClass.全局变量Screen.X * 9 / 16)
+        If Yu.YuClass.全局变量Screen.X / Yu.YuClass.全局变量Screen.Y < (16 / 9) Then
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.X, Yu.YuClass.全局变量Screen.X * 9 / 16)
         Else
-            Me.Size = New Point(Meltafen.YuClass.全局变量Screen.Y * 16 / 9, Meltafen.YuClass.全局变量Screen.Y)
+            Me.Size = New Point(Yu.YuClass.全局变量Screen.Y * 16 / 9, Yu.YuClass.全局变量Screen.Y)
         End If
 
-        Me.Location = New Point((Meltafen.YuClass.全局变量Screen.X - Me.Width) / 2, (Meltafen.YuClass.全局变量Screen.Y - Me.Height) / 2)
+        Me.Location = New Point((Yu.YuClass.全局变量Screen.X - Me.Width) / 2, (Yu.YuClass.全局变量Screen.Y - Me.Height) / 2)
 
         ' Panel1 takes 95 percent of the form height and is 1.2 times as wide as it is tall.
         ' Example: a 1080 px form gives 1026 x 1231.

@@ -301,7 +301,7 @@ Public Class Form死活题示范
 
             Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
             Dim sFn As String = Amain.MyQjF.胜利动画目录文件名 & MyZz.ToString & ".png"
-            Dim Bmp As New Bitmap(sFn)
+            Dim Bmp As New Bitmap(sFn.Replace("\", "/"))
 
             Dim iX, iY As Double
             ' Centres the frame. For example, a 400-pixel box with a 100-pixel frame gives x =
@@ -329,7 +329,7 @@ Public Class Form死活题示范
 
             Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
             Dim sFn As String = Amain.MyQjF.失败动画目录文件名 & MyZz.ToString & ".png"
-            Dim Bmp As New Bitmap(sFn)
+            Dim Bmp As New Bitmap(sFn.Replace("\", "/"))
 
             Dim iX, iY As Double
             iX = (PictureBox1.Width - Bmp.Width) * 0.5

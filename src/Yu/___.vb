@@ -28,7 +28,7 @@ Public Class 图片集
         图片Zs = 0
         For LsN = 1 To S图片.串zs
             图片Zs = 图片Zs + 1
-            图片(图片Zs) = New Bitmap(Amain.MyQjF.文件目录 & S图片.GetStr(LsN))
+            图片(图片Zs) = New Bitmap((Amain.MyQjF.文件目录 & S图片.GetStr(LsN)).Replace("\", "/"))
         Next
         ZZ = 1
     End Sub
@@ -40,13 +40,13 @@ Public Class 图片集
         图片(图片Zs) = New Bitmap(F)
         Select Case Get图格式(F)
             Case 1
-                图片(图片Zs).Save(Amain.MyQjF.文件目录 & 图片Zs.ToString & ".png", ImageFormat.Png)
+                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".png").Replace("\", "/"), ImageFormat.Png)
             Case 2
-                图片(图片Zs).Save(Amain.MyQjF.文件目录 & 图片Zs.ToString & ".bmp", ImageFormat.Bmp)
+                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".bmp").Replace("\", "/"), ImageFormat.Bmp)
             Case 3
-                图片(图片Zs).Save(Amain.MyQjF.文件目录 & 图片Zs.ToString & ".Jpeg", ImageFormat.Bmp)
+                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".Jpeg").Replace("\", "/"), ImageFormat.Bmp)
             Case Else
-                图片(图片Zs).Save(Amain.MyQjF.文件目录 & 图片Zs.ToString & ".gif", ImageFormat.Jpeg)
+                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".gif").Replace("\", "/"), ImageFormat.Jpeg)
         End Select
     End Sub
 
