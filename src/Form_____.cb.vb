@@ -99,6 +99,17 @@ Partial Public Class Form讲义题输入
                 D终点P = MyQj.当前题_.图(My当前P.Y).Location
         End Select
         Is修改过 = True
+        ' Preview: the layer enters from the side the mode names and stops at its stored place.
+        D进入方式 = T进入方式
+        DPic = GetPic(My当前P)
+        D开始P = D终点P
+        Select Case D进入方式
+            Case 2 : D开始P.X -= 50
+            Case 3 : D开始P.X += 50
+            Case 4 : D开始P.Y -= 50
+            Case 5 : D开始P.Y += 50
+        End Select
+        Timer1.Start()
     End Sub
 
 
