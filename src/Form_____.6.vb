@@ -250,7 +250,7 @@ Public Class Form选择题示范
 
             Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
             Dim sFn As String = Amain.MyQjF.胜利动画目录文件名 & MyZz.ToString & ".png"
-            Dim Bmp As New Bitmap(sFn)
+            Dim Bmp As New Bitmap(sFn.Replace("\", "/"))
 
             Dim iX, iY As Double
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
@@ -274,7 +274,7 @@ Public Class Form选择题示范
 
             Dim g As Graphics = Graphics.FromImage(PictureBox1.Image)
             Dim sFn As String = Amain.MyQjF.失败动画目录文件名 & MyZz.ToString & ".png"
-            Dim Bmp As New Bitmap(sFn)
+            Dim Bmp As New Bitmap(sFn.Replace("\", "/"))
 
             Dim iX, iY As Double
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
