@@ -32,7 +32,7 @@ Public Class Form自由落子示范
 
         ' Works on a copy, so edits never change the caller's board.
         MyT = New OBRONO.一个棋盘类
-        MyT.复制棋盘(T)
+        MyT = T.Copy
         MyT.HB = T.HB
 
         Dim bb As Boolean = False
