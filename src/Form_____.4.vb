@@ -449,7 +449,7 @@ Public Class Form隐形库挑选
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
         ' Setting the count to 0 empties the store as far as this form sees, and 列表 then hides
         ' every box.
-        MyQj.隐形库.Z总数 = 0
+        MyQj.隐形库.Z总数 = 0 : MyQj.隐形库.is修改过 = True
         列表()
     End Sub
     ''' <summary>

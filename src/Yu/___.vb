@@ -46,7 +46,7 @@ Public Class 图片集
             Case 3
                 图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".Jpeg").Replace("\", "/"), ImageFormat.Bmp)
             Case Else
-                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".gif").Replace("\", "/"), ImageFormat.Jpeg)
+                图片(图片Zs).Save((Amain.MyQjF.文件目录 & 图片Zs.ToString & ".jpg").Replace("\", "/"), ImageFormat.Jpeg)
         End Select
     End Sub
 
