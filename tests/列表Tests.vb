@@ -63,4 +63,28 @@ Public Class 列表Tests
     Private Sub 新建(ByVal F As Form讲义列表)
         程序环境.调用(F, "Form讲义列表_MouseDown", F, New MouseEventArgs(MouseButtons.Left, 1, 800 * F.Width \ 1680, 840 * F.Height \ 945, 0))
     End Sub
+
+    ' The rules under the list: a lecture of more pieces than the callers' arrays hold comes back
+    ' whole from the server, and a server that can't be reached answers "error", the word that
+    ' 全库上传 stops on.
+    <Fact>
+    Public Sub 规则_长讲义与无服务器()
+        Dim 库集 As New SH.网络讲义库集合("5555555555")
+        Dim L As New SH.讲义库
+        For I As Integer = 1 To 60
+            L.添加("页" & I)
+        Next
+        库集.申请上传(1, L.MeTo串集.Meto大串)
+        Dim L2 As New SH.讲义库
+        L2.由下载串初始化(库集.申请下载(1))
+        Assert.Equal(60, L2.Z总数)
+        Assert.Equal("页60", L2.题J(60))
+
+        Global.讲义输入.My.MySettings.Default("讲义服务器") = "http://127.0.0.1:9/"
+        Try
+            Assert.Equal("error", NetNet.NetHTTP.请求("JY15555555555004000|"))
+        Finally
+            Global.讲义输入.My.MySettings.Default("讲义服务器") = "http://127.0.0.1:8741/"
+        End Try
+    End Sub
 End Class
