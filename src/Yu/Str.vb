@@ -72,11 +72,11 @@ Module Str
         Dim T As String = ""
         For I As Integer = 1 To Len(S)
             Dim C As String = Mid(S, I, 1)
-            Dim H As Integer = 0
+            Dim H As Integer = 0, 码 As Integer = GB码(GB, C)
             For J As Integer = 1 To Len(首字)
-                If GB码(GB, C) >= GB码(GB, Mid(首字, J, 1)) Then H = J
+                If 码 >= GB码(GB, Mid(首字, J, 1)) Then H = J
             Next
-            If AscW(C) > 255 And H > 0 And GB码(GB, C) < &HD7FA Then T = T & Mid(声母, H, 1) Else T = T & UCase(C)
+            If AscW(C) > 255 And H > 0 And 码 < &HD7FA Then T = T & Mid(声母, H, 1) Else T = T & UCase(C)
         Next
         Return T
     End Function
