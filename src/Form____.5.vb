@@ -199,7 +199,7 @@ Public Class Form讲义列表
     Private Sub ListBox1_Resize(sender As Object, e As EventArgs) Handles ListBox1.Resize
     End Sub
     Private Sub ListBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBox1.MouseMove
-        ContextMenuStrip1.Hide()
+        If Not ContextMenuStrip1.Bounds.Contains(MousePosition) Then ContextMenuStrip1.Hide()
     End Sub
     Private Sub 演示ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 演示ToolStripMenuItem.Click
         Dim H = ListBox1.SelectedIndex

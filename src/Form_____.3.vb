@@ -527,7 +527,7 @@ Partial Public Class Form讲义题输入
 
     End Sub
 
-    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripTextBox1.Click
+    Private Sub ToolStripTextBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim zz As 讲义输入.SH.讲义文字串类, MyZs As String
         zz = MyQj.当前题_.串(My当前P.Y)
 

@@ -53,6 +53,10 @@ Partial Public Class Form讲义题输入
             ComboBox进入模式.Items.Add(Amain.MyQj.当前库_.换算动画模式Str(i))
         Next
 
+        ' Mono's ToolStripTextBox does not pass on the Click of the box it hosts; .NET raises it on both.
+        AddHandler ToolStripTextBox1.TextBox.Click, AddressOf ToolStripTextBox1_Click
+        AddHandler ToolStripTextBox2.TextBox.Click, AddressOf ToolStripTextBox2_Click
+        AddHandler ToolStripTextBox像素.TextBox.Click, AddressOf ToolStripTextBox像素_Click
         开始()
     End Sub
 #End Region

@@ -105,7 +105,7 @@ Partial Public Class Form讲义题输入
         修改框初始化(My当前P.Y, My当前P.X)
         调整位置(KK, Q棋盘.Location, My当前P.X)
     End Sub
-    Private Sub ToolStripTextBox像素_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox像素.Click
+    Private Sub ToolStripTextBox像素_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Q棋盘 As 一个棋盘类 = MyQj.当前题_.棋(My当前P.Y)
         ' The percentage is stored 40 lower than the size the user sees. Typing 55 stores 15, and
         ' the default shown is the stored value plus 40.
@@ -489,7 +489,7 @@ Partial Public Class Form讲义题输入
         修改框初始化(My当前P.Y, My当前P.X)
         调整位置(GetPic(My当前P), GetLocation(My当前P), My当前P.X)
     End Sub
-    Private Sub ToolStripTextBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripTextBox2.Click
+    Private Sub ToolStripTextBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim ST = InputBox("请输入图片大小（3-60）", "建议10-30", MyQj.当前题_.图(My当前P.Y).大小.ToString)
         ' Only sizes 3 to 60 are accepted. Blank or non-numeric input gives 0 and is rejected.
         If Val(ST) < 3 Or Val(ST) > 60 Then Exit Sub

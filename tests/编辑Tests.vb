@@ -117,7 +117,7 @@ Public Class 编辑Tests
                 End Using
                 Assert.Equal(N, New Yu.图片集(Amain.MyQjF.文件目录).图片Zs)
                 Using I As New 输入应答("50")
-                    点(F, "ToolStripTextBox2_Click")
+                    程序环境.调用(F.ToolStripTextBox2.TextBox, "OnClick", EventArgs.Empty)
                 End Using
                 Dim 存 = New 讲义题(页().MeToStr).图(1)
                 Assert.Equal({N, 50}, {存.图片编号, 存.大小})

@@ -30,13 +30,20 @@ Public Class 讲义Tests
         F.Dispose()
     End Sub
 
-    ' J5: 删除 of row 2, confirmed: lecture 3 moves up to slot 2 and slot 3 goes.
+    ' J5: 删除 of row 2, chosen from the menu that a click opens (Mono follows the mouse-up with a
+    ' move at the same point, which must leave it open), confirmed: lecture 3 moves up to slot 2
+    ' and slot 3 goes.
     <Fact>
     Public Sub J5_删除()
         Dim F As Form讲义列表 = 列表于("4444444442", 0, "甲", "乙", "丙")
         F.ListBox1.SelectedIndex = 1
+        Dim 点 = F.ListBox1.PointToClient(Control.MousePosition)
+        Dim E As New MouseEventArgs(MouseButtons.Left, 1, 点.X, 点.Y, 0)
+        程序环境.调用(F, "ListBox1_MouseDown", F.ListBox1, E)
+        程序环境.调用(F, "ListBox1_MouseMove", F.ListBox1, E)
+        Assert.True(F.ContextMenuStrip1.Visible)
         Using A As New 应答器
-            程序环境.调用(F, "GdfgToolStripMenuItem_Click", F, EventArgs.Empty)
+            F.GdfgToolStripMenuItem.PerformClick()
             Assert.Equal(2, A.消息数)
         End Using
         Assert.Equal(2, New 网络讲义库集合("4444444442").申请总数())
