@@ -53,7 +53,12 @@ Partial Public Class Form讲义题输入
             ComboBox进入模式.Items.Add(Amain.MyQj.当前库_.换算动画模式Str(i))
         Next
 
-        ' Mono's ToolStripTextBox does not pass on the Click of the box it hosts; .NET raises it on both.
+        ' Under Mono a ToolStripTextBox is laid out 0 px wide, so its toolbar is widened to keep the
+        ' other buttons on it, and it does not pass on the Click of the box it hosts; .NET raises
+        ' that Click on the item as well.
+        For Each B In {ToolStripTextBox1, ToolStripTextBox2, ToolStripTextBox像素}
+            If B.Width = 0 Then B.TextBox.MinimumSize = New Size(52, 0) : B.Owner.Width += 52
+        Next
         AddHandler ToolStripTextBox1.TextBox.Click, AddressOf ToolStripTextBox1_Click
         AddHandler ToolStripTextBox2.TextBox.Click, AddressOf ToolStripTextBox2_Click
         AddHandler ToolStripTextBox像素.TextBox.Click, AddressOf ToolStripTextBox像素_Click

@@ -116,6 +116,8 @@ Public Class 编辑Tests
                     程序环境.调用(F, "PictureBox图片1_MouseDoubleClick", F, 左键)
                 End Using
                 Assert.Equal(N, New Yu.图片集(Amain.MyQjF.文件目录).图片Zs)
+                ' The size box is wide enough to click, and 返回 stays on the toolbar beside it.
+                Assert.Equal({52, ToolStripItemPlacement.Main}, {F.ToolStripTextBox2.TextBox.Width, F.ToolStripButton24.Placement})
                 Using I As New 输入应答("50")
                     程序环境.调用(F.ToolStripTextBox2.TextBox, "OnClick", EventArgs.Empty)
                 End Using
