@@ -88,6 +88,7 @@ Public Class FormGetMsg
         Dim rec As New RectangleF(olds.X, olds.Y, mysize.Width, mysize.Height)
         Dim mybrush As New SolidBrush(Color.White)
         g.DrawString(S, F, mybrush, rec)
+        g.Dispose() : F.Dispose() : mybrush.Dispose()
 
         ' Centred horizontally, 20 px above the vertical centre.
         pic.Location = New Point((Me.Width - Me.PictureBox1.Width) / 2, (Me.Height - Me.PictureBox1.Height) \ 2 - 20)

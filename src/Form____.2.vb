@@ -80,6 +80,7 @@ Public Class Form按钮选择
                 If MyG(X, Y) <> 0 Then MyQP.画一子(New Point(X, Y), MyG0, MyG(X, Y))
             Next
         Next
+        MyG0.Dispose()
         Me.PictureBox1.Refresh() : '不停顿的加速画
     End Sub
 

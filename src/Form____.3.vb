@@ -41,7 +41,7 @@ Public Class Form挑选图片
         画图片(PictureBox4, Amain.MyQj.图片集P.ZZ + 3)
         画图片(PictureBox5, Amain.MyQj.图片集P.ZZ + 4)
         画图片(PictureBox6, Amain.MyQj.图片集P.ZZ + 5)
-        Me.Text = "共" + Amain.MyQj.图片集P.图片Zs.ToString + "张图片  当前" + Amain.MyQj.图片集P.ZZ.ToString + "-" + (Amain.MyQj.图片集P.ZZ + 2).ToString + "页"
+        Me.Text = "共" + Amain.MyQj.图片集P.图片Zs.ToString + "张图片  当前" + Amain.MyQj.图片集P.ZZ.ToString + "-" + (Amain.MyQj.图片集P.ZZ + 5).ToString + "页"
 
     End Sub
     Public Sub 画图片(ByVal P As PictureBox, ByVal H As Integer)
@@ -70,6 +70,7 @@ Public Class Form挑选图片
 
         Dim Q1 As New Point(0, 0)
         g.DrawImage(bmTemp, New Rectangle(Q1.X, Q1.Y, 图片W, 图片H), New Rectangle(0, 0, bmTemp.Width, bmTemp.Height), GraphicsUnit.Pixel)
+        g.Dispose() : bmTemp.Dispose()
         P.Refresh()
     End Sub
 

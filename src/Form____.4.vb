@@ -68,6 +68,7 @@ Public Class Form落子输入
                 My备份G(x, y) = gg_(x, y)
             Next y
         Next
+        cg.Dispose()
         PictureBox1.Refresh()
     End Sub
     Private Function Is界内(ByVal xi As Integer, ByVal yi As Integer) As Boolean
@@ -113,6 +114,7 @@ Public Class Form落子输入
         ' Takes back by lowering the move count Zs, never below 0.
         If MyT.QP(1).Zs <> 0 Then
             MyT.QP(1).Zs = MyT.QP(1).Zs - 1
+            is修改过 = True
             重画()
         End If
 

@@ -143,8 +143,10 @@ Public Class Form讲义列表
         Dim ft As Font                      ' 使用传入的字体和字号创建 Font 对象。                  
         ft = New Font(ListBox1.Font.Name, Fsize, FontStyle.Regular)
         ' 测量文本所占用的空间。                  
-        Dim size As SizeF = Me.CreateGraphics().MeasureString(Str, ft)      ' 不使用Me.Font，获得的是系统默认宽度的
+        Dim G As Graphics = Me.CreateGraphics()
+        Dim size As SizeF = G.MeasureString(Str, ft)      ' 不使用Me.Font，获得的是系统默认宽度的
 
+        G.Dispose() : ft.Dispose()
         ' 返回计算的宽度。                  
         Return New Point(size.Width, size.Height)
     End Function

@@ -147,6 +147,7 @@ Public Class Form讲义演示_
                 MyZZZ = MyZZZ + 1
                 Dim G As Graphics = Graphics.FromImage(PictureBox1.Image)
                 MyQZ.清空重画_落子到N_(G, New Point(PictureBox1.Width, PictureBox1.Height), MyZZZ)
+                G.Dispose()
                 PictureBox1.Refresh()
 
             End If
@@ -167,7 +168,8 @@ Public Class Form讲义演示_
                 MyZZZ = MyZZZ - 1
                 Dim G As Graphics = Graphics.FromImage(PictureBox1.Image)
                 MyQZ.清空重画_落子到N_(G, New Point(PictureBox1.Width, PictureBox1.Height), MyZZZ)
-
+                G.Dispose()
+                PictureBox1.Refresh()
             End If
         Else
             层减()

@@ -402,6 +402,7 @@ Partial Public Class Form讲义题输入
         ' A value of 0 means there is nothing to place. This is also the case in delete mode,
         ' where 计算下一手数值 returns 0, so the cursor shows No.
         If MySt = 0 Then
+            g.Dispose() : b.Dispose()
             P.Cursor = Cursors.No
             Exit Sub
         End If
@@ -423,6 +424,7 @@ Partial Public Class Form讲义题输入
         po = New Point(1, 1)
         MyZM.画一子(po, g, MySt)
         ic = b.GetHicon()
+        g.Dispose() : b.Dispose()
         zz = New System.Windows.Forms.Cursor(ic)
         P.Cursor = zz
 
@@ -660,7 +662,6 @@ Partial Public Class Form讲义题输入
         If i = 0 Then Exit Sub
         v = GetPic(My当前P)
         MyqP = MyQj.当前题_.棋(My当前P.Y)
-        My棋子状态 = i
         If My棋子状态 = 10001 Then
             My棋子状态 = i
             MyqP.清空重画(v, Panel1.Height)

@@ -65,7 +65,7 @@ Public Class Form隐形库挑选
             If ZZ > MyQj.隐形库.Z总数 Then Exit Sub
             显示一页(ZZ, C)
         Next
-        Me.Text = "共" + MyQj.图片集P.图片Zs.ToString + "张图片  当前" + MyQj.图片集P.ZZ.ToString + "-" + (MyQj.图片集P.ZZ + 5).ToString + "页"
+        Me.Text = "共" + MyQj.隐形库.Z总数.ToString + "页  当前" + MyQjF.隐形图ZZ.ToString + "-" + (MyQjF.隐形图ZZ + 2).ToString + "页"
     End Sub
 
 
@@ -404,6 +404,8 @@ Public Class Form隐形库挑选
     End Sub
 
     Private Sub Panel1_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel1.MouseDown
+        ' A panel with no entry shown does nothing.
+        If MyQjF.隐形图ZZ > MyQj.隐形库.Z总数 Then Exit Sub
         ' Only the left button picks an entry. Every other mouse button deletes the entry shown in
         ' this panel.
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -420,6 +422,7 @@ Public Class Form隐形库挑选
     End Sub
 
     Private Sub Panel2_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel2.MouseDown
+        If MyQjF.隐形图ZZ + 1 > MyQj.隐形库.Z总数 Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ' Panel2 is always the second column, so it maps to the window start plus 1. Panel3
             ' maps to plus 2.
@@ -434,6 +437,7 @@ Public Class Form隐形库挑选
     End Sub
 
     Private Sub Panel3_MouseDown(sender As Object, e As MouseEventArgs) Handles Panel3.MouseDown
+        If MyQjF.隐形图ZZ + 2 > MyQj.隐形库.Z总数 Then Exit Sub
         If e.Button = Windows.Forms.MouseButtons.Left Then
             Me.BackH = MyQjF.隐形图ZZ + 2
             Me.Close()

@@ -256,6 +256,7 @@ Public Class Form选择题示范
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
             iY = (PictureBox1.Height - Bmp.Height) * 0.5
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
+            g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
         End If
 
@@ -280,6 +281,7 @@ Public Class Form选择题示范
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
             iY = (PictureBox1.Height - Bmp.Height) * 0.5
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
+            g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
         End If
 

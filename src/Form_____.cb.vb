@@ -303,8 +303,8 @@ line:
         ' Val returns 0 for blank or non-numeric input, so a cancelled or empty box is turned away
         ' by the check below.
         tmp = CInt(Val(InputBox("本页讲义起步层转到？层（0-" & MyQj.当前题_.层次zs.ToString & ")", , MyQj.当前题_.起步层次.ToString)))
-        ' Zero and anything above the page's layer count leave the start layer unchanged.
-        If tmp = 0 Or tmp > MyQj.当前题_.层次zs Then
+        ' Zero or less and anything above the page's layer count leave the start layer unchanged.
+        If tmp < 1 Or tmp > MyQj.当前题_.层次zs Then
             Exit Sub
         Else
             MyQj.当前题_.起步层次 = tmp

@@ -40,6 +40,7 @@ Public Class Form变化图示范
         Dim MyNB As New Bitmap(My.Resources.Resources.bb0)
 
         Me.PictureBox1.Image = Tu.Module1.放大方形体宽(Tu.Module1.放大方形体高(MyNB, MySize * 20), MySize * 20)
+        MyNB.Dispose()
 
 
         MyQP = New OBRONO.F棋盘(MySize, My棋盘大小, My起点, My终点)
@@ -79,6 +80,7 @@ Public Class Form变化图示范
                 My备份G(X, Y) = G(X, Y)
             Next
         Next
+        MyG.Dispose()
         Me.PictureBox1.Refresh()
     End Sub
 

@@ -53,6 +53,7 @@ Public Class Form死活解答输入
         Dim bm As New Bitmap(My.Resources.bb0)
         ' Background is stretched to 20 stone widths in both directions.
         PictureBox1.Image = 放大方形体宽(放大方形体高(bm, MySize * 20), MySize * 20)
+        bm.Dispose()
         MyQP = New OBRONO.F棋盘(MySize, My棋盘大小, My起点, My终点)
         MyQP.is电脑屏幕 = True
         MyQP.换棋盘(2)
@@ -86,6 +87,7 @@ Public Class Form死活解答输入
                 My备份G(x_, y_) = Lsg(x_, y_)
             Next y_
         Next x_
+        g.Dispose()
         PictureBox1.Refresh()
     End Sub
 

@@ -479,6 +479,8 @@ Partial Public Class Form讲义题输入
         调整位置(GetPic(Me.My当前P), GetLocation(Me.My当前P), Me.My当前P.X)
     End Sub
     Private Sub ToolStripButton15_Click(sender As Object, e As EventArgs) Handles ToolStripButton15.Click
+        ' The font size stays at 8 or more, the least the size box takes.
+        If Amain.MyQj.当前题_.串(Me.My当前P.Y).字体大小 < 9 Then Exit Sub
         Amain.MyQj.当前题_.串(Me.My当前P.Y).字体大小 -= 1
 
         Dim P = Get当前图()

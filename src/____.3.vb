@@ -76,8 +76,9 @@ Partial Public Class Form讲义题输入
     Private Sub Label层数_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label层数.Click
         Dim N现在层 As Integer = MyQj.当前题_.计算层(My当前P.X, My当前P.Y)
         Dim N As Integer = CInt(Val(InputBox("层移动请输入移动到第几层？(1-" & MyQj.当前题_.层次zs.ToString & ")", "当前是第" & N现在层.ToString & "层", N现在层.ToString)))
-        ' A result of 0 (cancel, blank or non-numeric) or the current layer means no move.
-        If N = N现在层 Or N = 0 Then Exit Sub
+        ' A result of 0 (cancel, blank or non-numeric), the current layer or one outside 1 to 层次zs
+        ' means no move.
+        If N = N现在层 Or N < 1 Or N > MyQj.当前题_.层次zs Then Exit Sub
         MyQj.当前题_.层移动(N现在层, N)
         GetMsg("成功移动到第" & N.ToString & "层", 0)
         Label层数.Text = N.ToString
@@ -480,8 +481,8 @@ Partial Public Class Form讲义题输入
         调整位置(GetPic(My当前P), GetLocation(My当前P), My当前P.X)
     End Sub
     Private Sub ToolStripButton23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton23.Click
-        ' Values below 3 are refused here.
-        If MyQj.当前题_.图(My当前P.Y).大小 < 3 Then Exit Sub
+        ' 3 is the least size, so it is not shrunk further.
+        If MyQj.当前题_.图(My当前P.Y).大小 <= 3 Then Exit Sub
         MyQj.当前题_.图(My当前P.Y).大小 -= 1
         Dim KK As PictureBox = Get当前图()
         MyQj.当前题_.图(My当前P.Y).画图片(KK, Panel1.Height)

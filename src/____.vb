@@ -127,6 +127,7 @@ Public Class Form死活题示范
             Next
         Next
 
+        g.Dispose()
         PictureBox1.Refresh()
     End Sub
 
@@ -309,6 +310,7 @@ Public Class Form死活题示范
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
             iY = (PictureBox1.Height - Bmp.Height) * 0.5
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
+            g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
 
         End If
@@ -335,6 +337,7 @@ Public Class Form死活题示范
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
             iY = (PictureBox1.Height - Bmp.Height) * 0.5
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
+            g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
 
         End If

@@ -123,6 +123,7 @@ Public Class Form自由落子示范
             Next
         Next
 
+        g.Dispose()
         PictureBox1.Refresh()
     End Sub
 

@@ -16,12 +16,12 @@ Module FClass
         Return A(0)
     End Function
     ''' <summary>
-    ''' Returns the text between the first and second dot, so "a.b.png" gives "b". A name without a
-    ''' dot throws.
+    ''' Returns the text after the last dot, so "a.b.png" gives "png". A name without a dot gives
+    ''' the whole name.
     ''' </summary>
     Function Get扩展名(ByVal F As String) As String
         Dim A() As String = F.Split(".")
-        Return A(1)
+        Return A(UBound(A))
     End Function
     Function IsFileOk(ByVal F As String) As Boolean
         Return System.IO.File.Exists(F)

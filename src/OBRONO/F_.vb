@@ -39,6 +39,7 @@ Namespace OBRONO
                 Dim pp As Point = New Point(2, y)
                 H记号(pp, 4, -1, G)
             Next
+            G.Dispose()
             ' Column 2 sits at Left+Ge = 1.8*Ge, the middle of this 3.6*Ge-wide strip.
             P.Size = New Point(Ge * 3.6, Ge * 203.2)
         End Sub
@@ -93,7 +94,7 @@ Namespace OBRONO
         End Sub
         Public Sub H数字(ByVal P As Point, ByVal sz As String, ByVal HB As Integer, ByRef g As Graphics)
             Dim 坐 As Point = 棋盘PointTo像素Point(P)
-            Dim B As New SolidBrush(Color.White)
+            Dim B As SolidBrush
             If HB = 1 Then
                 B = New SolidBrush(Color.White)
             Else
@@ -123,6 +124,7 @@ Namespace OBRONO
                     Dim 起点 As New Point((Ge - 文字大小.Width) / 2, (Ge - 文字大小.Height) / 2)
                     Dim m As New RectangleF(坐.X + 起点.X, 坐.Y + 起点.Y, 文字大小.Width, 文字大小.Height)
                     g.DrawString(sz, F, B, m)
+                    F.Dispose()
                 Case Is = 2
                     Dim Fn As Single
                     If Amain.MyQjF.Is小字体 Then
@@ -140,6 +142,7 @@ Namespace OBRONO
                     Dim 起点 As New Point((Ge - 文字大小.Width) / 2, (Ge - 文字大小.Height) / 2)
                     Dim m As New RectangleF(坐.X + 起点.X, 坐.Y + 起点.Y, 文字大小.Width, 文字大小.Height)
                     g.DrawString(sz, F, B, m)
+                    F.Dispose()
                 Case Is = 3
                     Dim Fn As Single
                     If Amain.MyQjF.Is小字体 Then
@@ -157,7 +160,9 @@ Namespace OBRONO
                     Dim 起点 As New Point((Ge - 文字大小.Width) / 2, (Ge - 文字大小.Height) / 2)
                     Dim m As New RectangleF(坐.X + 起点.X, 坐.Y + 起点.Y, 文字大小.Width, 文字大小.Height)
                     g.DrawString(sz, F, B, m)
+                    F.Dispose()
             End Select
+            B.Dispose()
         End Sub
         Public Sub H记号(ByVal p As Point, ByVal Mode As Integer, ByVal HB As Integer, ByRef g As Graphics)
             Dim 坐 As Point = 棋盘PointTo像素Point(p)

@@ -72,14 +72,17 @@ Namespace OBRONO
                     棋盘图 = New Bitmap(540, 540)
                     Dim g As Graphics = Graphics.FromImage(棋盘图)
                     g.Clear(Color.SeaGreen)
+                    g.Dispose()
                 Case 4
                     棋盘图 = New Bitmap(540, 540)
                     Dim g As Graphics = Graphics.FromImage(棋盘图)
                     g.Clear(Color.WhiteSmoke)
+                    g.Dispose()
                 Case 5
                     棋盘图 = New Bitmap(540, 540)
                     Dim g As Graphics = Graphics.FromImage(棋盘图)
                     g.Clear(Color.Orange)
+                    g.Dispose()
                 ' 0 keeps the current board picture and only rebuilds the cached images from it.
                 Case 0
 
@@ -147,7 +150,9 @@ Namespace OBRONO
                 Dim bush1 As SolidBrush
                 bush1 = New SolidBrush(Color.FromArgb(cr, cg, cb))
                 G.FillEllipse(bush1, LipX - 3 * szsc, LipY - 3 * szsc, 6 * szsc, 6 * szsc)
+                bush1.Dispose()
             Next
+            mba.Dispose() : mbb.Dispose()
 
         End Sub
         Public Sub HQP_1(ByVal GG As Graphics) ''在GG上画棋盘
@@ -229,6 +234,7 @@ Namespace OBRONO
             ww = CUInt(p2.X - p1.X) : hh = CUInt(p2.Y - p1.Y)
             ' The crop is placed at 边距 shifted by -xx on each axis.
             GG.DrawImage(Pic, New Rectangle(边距.X - xx, 边距.Y - yy, p2.X - p1.X, p2.Y - p1.Y), New Rectangle(p1.X, p1.Y, p2.X - p1.X, p2.Y - p1.Y), GraphicsUnit.Pixel)
+            G.Dispose() : Pic.Dispose()
         End Sub
         Public Function 智能判断是否用粗体_(ByVal G(,) As Integer) As Boolean '判断棋盘是否有70%有子，以粗体显示
             Dim iCount As Integer = 0
@@ -253,6 +259,7 @@ Namespace OBRONO
         Public Sub HQPNew_(ByVal P As PictureBox) ' p=大图片  '这时GG已经是画好一定的一个棋盘图了
             Dim L As New Bitmap(棋盘图)
             P.Image = Tu.放大方形体宽(Tu.放大方形体高(L, Ge * 20), Ge * 20)  '取得了P图片
+            L.Dispose()
 
             Dim QWHQP As Graphics
             QWHQP = Graphics.FromImage(原图)
@@ -265,6 +272,7 @@ Namespace OBRONO
                 P.Size = New Point(GetZsize, GetZsize) ' 因为P是空的 root图片
                 g = Graphics.FromImage(P.Image)  '大图片
                 Hqp(g)  '大图片上画棋盘线
+                QWHQP.Dispose() : g.Dispose()
                 Exit Sub
             End If
             '要画的是板块
@@ -284,6 +292,7 @@ Namespace OBRONO
             Dim B As Size
             DFS = Graphics.FromImage(P.Image)
             DFS.DrawImage(原图, New Rectangle(0, 0, p2.X - p1.X, p2.Y - p1.Y), New Rectangle(p1.X, p1.Y, p2.X - p1.X, p2.Y - p1.Y), GraphicsUnit.Pixel)
+            QWHQP.Dispose() : DFS.Dispose()
 
             ' The PictureBox is resized to exactly the cropped width and height.
             B = New Point(ww, hh)
@@ -532,6 +541,7 @@ Namespace OBRONO
                     Dim r As RectangleF
                     r = New RectangleF(gwz.X + gwz2.X, gwz.Y + gwz2.Y, S.Width, S.Height)
                     g.DrawString(sz, fff, mbb, r)
+                    fff.Dispose()
 
                 Case 2
                     Dim fsize As Single
@@ -554,6 +564,7 @@ Namespace OBRONO
                     Dim r As RectangleF
                     r = New RectangleF(gwz.X + gwz2.X, gwz.Y + gwz2.Y, S.Width, S.Height)
                     g.DrawString(sz, fff, mbb, r)
+                    fff.Dispose()
 
                 Case 3
                     Dim fsize As Single
@@ -576,6 +587,7 @@ Namespace OBRONO
                     Dim r As RectangleF
                     r = New RectangleF(gwz.X + gwz2.X, gwz.Y + gwz2.Y, S.Width, S.Height)
                     g.DrawString(sz, fff, mbb, r)
+                    fff.Dispose()
 
             End Select
 

@@ -230,6 +230,7 @@ Public Class 一个棋盘类
                 End If
             Next
         Next
+        GG.Dispose()
         Pic.Refresh()
 	End Sub
 	Sub 清空重画(ByVal P As PictureBox, ByVal Gao As Integer)
@@ -238,6 +239,7 @@ Public Class 一个棋盘类
 		Dim BL As Integer = (棋子像素百分比 + 40) * Gao \ 800
 		Dim V As New Bitmap(My.Resources.bb0)
 		P.Image = Tu.放大方形体宽(Tu.放大方形体高(V, BL * 20), BL * 20)
+		V.Dispose()
 		MyQP = New F棋盘(BL, Size, 起步P, 结束P)
 		MyQP.is电脑屏幕 = True
 		MyQP.HQPNew_(P)
@@ -252,12 +254,14 @@ Public Class 一个棋盘类
 				If Is界内(I, K) And G(I, K) <> 0 Then MyQP.画一子(New Point(I, K), GG, G(I, K))
 			Next
 		Next
+		GG.Dispose()
 		P.Refresh()
     End Sub
 	Sub 清空重画_落子到N(ByVal P As PictureBox, ByVal Gao As Integer, ByVal N As Integer)
 		Dim BL As Integer = (棋子像素百分比 + 40) * Gao \ 800
 		Dim V As New Bitmap(My.Resources.bb0)
 		P.Image = Tu.放大方形体宽(Tu.放大方形体高(V, BL * 20), BL * 20)
+		V.Dispose()
 		MyQP = New F棋盘(BL, Size, 起步P, 结束P)
 		MyQP.is电脑屏幕 = True
 		MyQP.HQPNew_(P)
@@ -279,6 +283,7 @@ Public Class 一个棋盘类
 				If Is界内(I, K) And G(I, K) <> 0 Then MyQP.画一子(New Point(I, K), GG, G(I, K))
 			Next
 		Next
+		GG.Dispose()
 		P.Refresh()
 	End Sub
 	''' <summary>
@@ -290,6 +295,7 @@ Public Class 一个棋盘类
 		Dim BL As Integer = (棋子像素百分比 + 40) * PM.Y \ 800
 		Dim V As New Bitmap(My.Resources.bb0)
 		P.Image = Tu.放大方形体宽(Tu.放大方形体高(V, BL * 20), BL * 20)
+		V.Dispose()
 		MyQP = New F棋盘(BL, Size, 起步P, 结束P)
 		MyQP.is电脑屏幕 = True
 		MyQP.HQPNew_(P)
@@ -315,6 +321,7 @@ Public Class 一个棋盘类
 		PP = P.Size
         Px = Me.Get像素Location(PM, PP)
         GG.DrawImage(P.Image, New Rectangle(Px.X, Px.Y, PP.X, PP.Y), New Rectangle(0, 0, P.Width, P.Height), GraphicsUnit.Pixel)
+        Graph.Dispose() : P.Image.Dispose() : P.Dispose()
         Return New Rectangle(Px.X, Px.Y, PP.X, PP.Y)
     End Function
 
@@ -813,6 +820,7 @@ Public Class 一个棋盘类
         Dim BL As Integer = (棋子像素百分比 + 40) * PM.Y \ 800
         Dim V As New Bitmap(My.Resources.bb0)
         P.Image = Tu.放大方形体宽(Tu.放大方形体高(V, BL * 20), BL * 20)
+        V.Dispose()
         MyQP = New F棋盘(BL, Size, 起步P, 结束P)
         MyQP.is电脑屏幕 = True
         MyQP.HQPNew_(P)
@@ -833,6 +841,7 @@ Public Class 一个棋盘类
 
         Dim D As New Rectangle(Px.X, Px.Y, PP.X, PP.Y)
         GG.DrawImage(P.Image, D, New Rectangle(0, 0, P.Width, P.Height), GraphicsUnit.Pixel)
+        Graph.Dispose() : P.Image.Dispose() : P.Dispose()
         Return D
     End Function
     Private Function Get像素Location(ByVal PM As Point, ByVal Ps As Point) As Point

@@ -70,6 +70,7 @@ Public Class 讲义题
                 层次区域(I) = 画一层(层次(I), G, P原始大小, True)
             End If
         Next I
+        G.Dispose()
         Pic.Refresh()
     End Sub
     Private Function 画一层(ByVal P As Point, ByVal G As Graphics, ByVal Pm As Point, ByVal is含落子 As Boolean) As Rectangle

@@ -46,7 +46,7 @@ Public Class 围棋串集合
                 Return I - 1
             End If
         Next I
-        Return 0
+        Return 20
     End Function
 End Class
 End Namespace

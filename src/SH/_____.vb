@@ -69,7 +69,7 @@ Public Class 死活解答类
                 Return I - 1
             End If
         Next I
-        Return 0
+        Return 20
     End Function
 End Class
 Public Class 选择解答类

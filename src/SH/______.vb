@@ -179,6 +179,7 @@ Public Class 讲义文字串类
         Dim BB As New SolidBrush(Get颜色())
 
         G.DrawString(串, T_Font, BB, RF, DB)
+        G.Dispose() : T_Font.Dispose() : BB.Dispose() : DB.Dispose()
 
 
         P.Refresh()
@@ -199,6 +200,7 @@ Public Class 讲义文字串类
 
         Dim MRES As New Rectangle(PX.X, PX.Y, Ps.X, Ps.Y)
         G.DrawImage(P.Image, MRES, New Rectangle(0, 0, P.Width, P.Height), GraphicsUnit.Pixel)
+        P.Image.Dispose() : P.Dispose()
 
         Return MRES
 

@@ -7,6 +7,7 @@ Module Module1
         Dim OutB As New Bitmap(pp.X, pp.Y)
         Dim g As Graphics = Graphics.FromImage(OutB)
         g.DrawImage(Inb, New Rectangle(0, 0, pp.X, pp.Y), New Rectangle(p.X, p.Y, pp.X, pp.Y), GraphicsUnit.Pixel)
+        g.Dispose()
         Return OutB
     End Function
     ''' <summary>
@@ -31,6 +32,7 @@ Module Module1
         Loop
         Gr.DrawImage(InG, New Rectangle(I, 0, NewK - I - C, PP.Y), New Rectangle(C, 0, NewK - I - C, PP.Y), GraphicsUnit.Pixel)
         Gr.DrawImage(InG, New Rectangle(NewK - C, 0, C, PP.Y), New Rectangle(PP.X - C, 0, C, PP.Y), GraphicsUnit.Pixel)
+        Gr.Dispose()
         Return OutB
     End Function
     ''' <summary>
@@ -52,6 +54,7 @@ Module Module1
         Loop
         Gr.DrawImage(InG, New Rectangle(0, I, PP.X, NewG - I - C), New Rectangle(0, C, PP.X, NewG - I - C), GraphicsUnit.Pixel)
         Gr.DrawImage(InG, New Rectangle(0, NewG - C, PP.X, C), New Rectangle(0, PP.Y - C, PP.X, C), GraphicsUnit.Pixel)
+        Gr.Dispose()
         Return OutB
     End Function
 End Module

@@ -126,7 +126,7 @@ Public Class 串集
         PP = FreeFile()
         FileOpen(PP, F, OpenMode.Input)
         Do Until EOF(PP)
-            Input(PP, Ls)
+            Ls = LineInput(PP)
             添加(Ls)
         Loop
         FileClose(PP)
