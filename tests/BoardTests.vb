@@ -1,4 +1,5 @@
 ' J14 and J15 through 一个棋盘类 as the editor drives it, then the board rules under them.
+<Collection("程序")>
 Public Class 棋盘Tests
     ' J14: stones, a letter and numbered moves put on with 添加一子, and a life-and-death answer
     ' of 50 moves, come back the same through the string of a 讲义题.
@@ -63,6 +64,12 @@ Public Class 棋盘Tests
         Assert.Equal(0, A.匹配解答(串(3, 4, 4, 3, 5, 5)))
         A.解答(1).Zs -= 1
         Assert.Equal(0, A.匹配解答(串(3, 3, 4, 4, 5, 5)))
+
+        ' In 落子输入 a take-back alone is a change too.
+        Using W As New 应答器(GetType(Form落子输入), Sub(F) 程序环境.调用(F, "ToolStripButton3_Click", F, EventArgs.Empty))
+            Assert.True(New Form落子输入().输入落子(Q))
+        End Using
+        Assert.Equal(2, Q.QP(1).Zs)
     End Sub
 
     ' A group left without liberties is taken off, the edge of a 5-line board is no liberty, a

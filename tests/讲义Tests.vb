@@ -94,6 +94,23 @@ Public Class 讲义Tests
         End Using
         Assert.Equal({"1,2", "2,2", "1,2", "2,2", "2,2", "2,1", "2,2", "2,2", "2", "关1", "1,2", "关1"}, 记)
         F.Dispose()
+
+        ' On a board layer in layer mode, "," takes back the move shown and repaints the board.
+        Dim 题 As New 讲义题, 画 As Integer
+        题.棋(1).QP(1).添加(4, 4) : 题.插入层(New Point(2, 1), 1)
+        Amain.MyQj.当前库_ = New 讲义库 : Amain.MyQj.当前库_.添加(题.MeToStr)
+        Using A As New 应答器(GetType(Form讲义演示_), Sub(D)
+            Using M As New 应答器
+                键(D, "M"c) : 键(D, "."c)
+            End Using
+            AddHandler D.Controls("PictureBox1").Paint, Sub() 画 += 1
+            键(D, ","c)
+            记 = New List(Of String) From {取(D, "MyZZZ")}
+        End Sub)
+            Call New Form讲义演示_().开始(1)
+        End Using
+        Assert.Equal({"0"}, 记)
+        Assert.True(画 > 0)
     End Sub
 
     ' J7: key K writes every lecture of the shown collection, in order, to res/MyCs.jyk.
