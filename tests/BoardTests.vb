@@ -28,6 +28,22 @@ Public Class 棋盘Tests
         Assert.True(R.死活解答.解答(1).isSame(Q.死活解答.解答(1)))
         Assert.Equal(0, R.死活解答.解答(2).Zs)
         Assert.Equal(S, New SH.讲义题(S).MeToStr)
+
+        ' In the editor, a mark chosen through 特殊 while numbering redraws the board.
+        Amain.MyQj.当前库_ = New SH.讲义库
+        Dim 选 As Action(Of Form) = Sub(B)
+            Dim P As OBRONO.F棋盘 = B.GetType().GetField("MyQP", 输入应答.私有).GetValue(B)
+            Dim 点 As Point = P.棋盘PointTo像素Point(New Point(1, 1)) + New Size(P.Ge / 2, P.Ge / 2)
+            程序环境.调用(B, "PictureBox1_MouseDown", B, New MouseEventArgs(MouseButtons.Left, 1, 点.X, 点.Y, 0))
+        End Sub
+        Using E As New Form讲义题输入, A As New 应答器(GetType(Form按钮选择), 选)
+            E.Show()
+            程序环境.调用(E, "ToolStripMenuItem29_Click", E, EventArgs.Empty) ' 添加棋盘层
+            程序环境.调用(E, "ToolStripButton落子_Click_1", E, EventArgs.Empty)
+            Dim 图 As Image = E.PictureBox棋1.Image
+            程序环境.调用(E, "ToolStripButton特殊_Click", E, EventArgs.Empty)
+            Assert.NotSame(图, E.PictureBox棋1.Image)
+        End Using
     End Sub
 
     ' J15: moves entered as 落子输入 does (a take-back is Zs -= 1) replay with the captured pair

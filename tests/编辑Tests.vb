@@ -78,6 +78,8 @@ Public Class 编辑Tests
             Assert.Equal("黑先", 页().串(1).串)
             点(F, "ToolStripMenuItem28_Click")
             点(F, "PictureBox串1_Click")
+            For k = 1 To 20 : 点(F, "ToolStripButton15_Click") : Next ' smaller, down to 8
+            Assert.Equal(8, 页().串(1).字体大小)
             点(F, "Button4_Click") ' one step down
             Dim P = F.PictureBox串1, 终 = P.Location
             F.ComboBox进入模式.SelectedIndex = 2 ' 右边进入
@@ -87,7 +89,9 @@ Public Class 编辑Tests
             程序环境.等待(Function() Not F.Timer1.Enabled)
             Assert.Equal(终, P.Location)
             Assert.Equal(3, New 讲义题(页().MeToStr).串(1).进入方式)
-            Using A As New 应答器, I As New 输入应答("2")
+            Using A As New 应答器, I As New 输入应答("3", "2")
+                点(F, "Label层数_Click") ' there is no layer 3
+                Assert.Equal(0, A.消息数)
                 点(F, "Label层数_Click")
                 Assert.Equal({New Point(1, 2), New Point(1, 1)}, 页().层次.Skip(1).Take(2).ToArray())
                 程序环境.调用(F, "PictureBox串1_MouseUp", P, 右键)
@@ -101,7 +105,7 @@ Public Class 编辑Tests
     ' start-up load) and picks it; size.
     <Fact>
     Public Sub J16_图片层()
-        Dim 源 = Path.Combine(Path.GetTempPath(), "导入.jpg")
+        Dim 源 = Path.Combine(Path.GetTempPath(), "导入.1.jpg")
         Using B As New Bitmap(30, 20) : B.Save(源, Imaging.ImageFormat.Jpeg) : End Using
         Dim N = Amain.MyQj.图片集P.图片Zs + 1
         Try
@@ -141,14 +145,15 @@ Public Class 编辑Tests
                 Dim Y = CType(x, Form隐形库挑选)
                 点(Y, "ToolStripButton3_Click")
                 点(Y, "ToolStripButton3_Click") ' no entry 7: stays at 4-5
-                可见 = {Y.PictureBox串1.Visible, Y.PictureBox串11.Visible, Y.PictureBox串21.Visible}
+                程序环境.调用(Y, "Panel3_MouseDown", Y, 左键) ' no entry 6: nothing picked
+                可见 = {Y.PictureBox串1.Visible, Y.PictureBox串11.Visible, Y.PictureBox串21.Visible, CInt(Y.GetType().GetField("BackH", 输入应答.私有).GetValue(Y)) = -2}
                 程序环境.调用(Y, "Panel2_MouseDown", Y, 右键)
                 程序环境.调用(Y, "Panel1_MouseDown", Y, 左键)
             End Sub
             Using B As New 应答器(GetType(Form隐形库挑选), 挑选)
                 点(F, "粘贴页ToolStripMenuItem_Click")
             End Using
-            Assert.Equal({True, True, False}, 可见)
+            Assert.Equal({True, True, False, True}, 可见)
             Assert.Equal({4, 1, 0}, {隐.Z总数, Amain.MyQj.当前库_.Z总数, 隐.IsHave(一页("页5"))})
             隐.is修改过 = False
             Using B As New 应答器(GetType(Form隐形库挑选), Sub(x) 点(x, "ToolStripButton2_Click"))
