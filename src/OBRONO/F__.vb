@@ -590,6 +590,7 @@ Namespace OBRONO
                     fff.Dispose()
 
             End Select
+            mbb.Dispose()
 
         End Sub
         Private Function 智能计算p(ByVal P As Point) As Point
