@@ -99,7 +99,7 @@ Public Class 演示Tests
         题.插入层(New Point(2, 1), 1)
         Amain.MyQj.当前库_ = New SH.讲义库
         Amain.MyQj.当前库_.添加(题.MeToStr())
-        Using A As New 应答器(GetType(Form讲义演示_), Sub(D)
+        Using A As New 应答器(GetType(Form讲义演示), Sub(D)
             Dim T As SH.讲义题 = 取(D, "MyT"), R As Rectangle = T.层次区域(1)
             程序环境.调用(D, "PictureBox1_MouseDown", D, New MouseEventArgs(MouseButtons.Left, 1, R.X + R.Width \ 2, R.Y + R.Height \ 2, 0))
             Dim K As ToolStripItem = CType(D.Controls("ToolStrip3"), ToolStrip).Items("ToolStripButton" & 按钮)
@@ -109,7 +109,7 @@ Public Class 演示Tests
             End Using
             后 = T.棋(1)
         End Sub)
-            Call New Form讲义演示_().开始(1)
+            Call New Form讲义演示().开始(1)
         End Using
         Assert.NotNull(后)
         Return 后

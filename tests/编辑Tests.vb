@@ -48,7 +48,7 @@ Public Class 编辑Tests
             点(F, "ToolStripButton14_Click")
             点(F, "ToolStripLabel起步层_Click")
             Dim 演示页 As Integer
-            Using A As New 应答器(GetType(Form讲义演示_), Sub(x) 演示页 = CInt(x.GetType().GetField("MyH", 输入应答.私有).GetValue(x)))
+            Using A As New 应答器(GetType(Form讲义演示), Sub(x) 演示页 = CInt(x.GetType().GetField("MyH", 输入应答.私有).GetValue(x)))
                 点(F, "ToolStripButton4_Click")
             End Using
             Assert.Equal(2, 演示页)

@@ -62,7 +62,7 @@ Public Class 讲义Tests
         Call New 网络讲义库集合("4444444443").申请添加()
         F.列表()
         Dim 记 As New List(Of String), 次 As Integer
-        Using A As New 应答器(GetType(Form讲义演示_),
+        Using A As New 应答器(GetType(Form讲义演示),
             Sub(D)
                 Dim 态 As Func(Of String) = Function() 取(D, "MyH") & "," & 取(D, "Myzz")
                 Dim 关 As Integer, H As FormClosingEventHandler = Sub() 关 += 1
@@ -77,9 +77,9 @@ Public Class 讲义Tests
                     End If
                     AddHandler D.FormClosing, H
                     If 次 = 1 Then
-                        程序环境.调用(D, "Form讲义演示__KeyDown", D, New KeyEventArgs(Keys.Escape))
+                        程序环境.调用(D, "Form讲义演示_KeyDown", D, New KeyEventArgs(Keys.Escape))
                     Else
-                        程序环境.调用(D, "Form讲义演示__MouseDown", D, New MouseEventArgs(MouseButtons.Left, 1, 90 * D.Width \ 1680, 50 * D.Height \ 945, 0))
+                        程序环境.调用(D, "Form讲义演示_MouseDown", D, New MouseEventArgs(MouseButtons.Left, 1, 90 * D.Width \ 1680, 50 * D.Height \ 945, 0))
                     End If
                     RemoveHandler D.FormClosing, H
                 End Using
@@ -99,7 +99,7 @@ Public Class 讲义Tests
         Dim 题 As New 讲义题, 画 As Integer
         题.棋(1).QP(1).添加(4, 4) : 题.插入层(New Point(2, 1), 1)
         Amain.MyQj.当前库_ = New 讲义库 : Amain.MyQj.当前库_.添加(题.MeToStr)
-        Using A As New 应答器(GetType(Form讲义演示_), Sub(D)
+        Using A As New 应答器(GetType(Form讲义演示), Sub(D)
             Using M As New 应答器
                 键(D, "M"c) : 键(D, "."c)
             End Using
@@ -107,7 +107,7 @@ Public Class 讲义Tests
             键(D, ","c)
             记 = New List(Of String) From {取(D, "MyZZZ")}
         End Sub)
-            Call New Form讲义演示_().开始(1)
+            Call New Form讲义演示().开始(1)
         End Using
         Assert.Equal({"0"}, 记)
         Assert.True(画 > 0)
@@ -160,6 +160,6 @@ Public Class 讲义Tests
     End Function
 
     Private Sub 键(ByVal D As Form, ByVal K As Char)
-        程序环境.调用(D, "Form讲义演示__KeyPress", D, New KeyPressEventArgs(K))
+        程序环境.调用(D, "Form讲义演示_KeyPress", D, New KeyPressEventArgs(K))
     End Sub
 End Class

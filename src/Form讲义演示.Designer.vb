@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form讲义演示_
+Partial Class Form讲义演示
     Inherits System.Windows.Forms.Form
 
     'Form 重写 Dispose，以清理组件列表。
@@ -22,7 +22,7 @@ Partial Class Form讲义演示_
     '不要使用代码编辑器修改它。
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form讲义演示_))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form讲义演示))
         Me.PictureBox1 = New System.Windows.Forms.PictureBox
         Me.ToolStrip3 = New System.Windows.Forms.ToolStrip
         Me.ToolStripButton摆变化 = New System.Windows.Forms.ToolStripButton
@@ -101,7 +101,7 @@ Partial Class Form讲义演示_
         Me.ToolStripButton20.Size = New System.Drawing.Size(77, 28)
         Me.ToolStripButton20.Text = "返回"
         '
-        'Form讲义演示_
+        'Form讲义演示
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -112,8 +112,8 @@ Partial Class Form讲义演示_
         Me.Controls.Add(Me.PictureBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True
-        Me.Name = "Form讲义演示_"
-        Me.Text = "Form讲义演示_"
+        Me.Name = "Form讲义演示"
+        Me.Text = "Form讲义演示"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStrip3.ResumeLayout(False)
         Me.ToolStrip3.PerformLayout()

@@ -1,8 +1,8 @@
 ''' <summary>
-''' Shows a choice problem. The learner clicks the marked points; a wrong one fails, and choosing
-''' every right one wins. A win or fail animation is then played over the board.
+''' Shows a life-and-death problem. The learner's moves and the computer's replies are checked
+''' against the stored solutions in MyT, and a win or fail animation is played over the board.
 ''' </summary>
-Public Class Form选择题示范
+Public Class Form死活题示范
 
     Dim MySize As UInt32
     Dim My棋盘大小 As UInt32
@@ -13,9 +13,6 @@ Public Class Form选择题示范
     Dim My备份G(19, 19) As Integer
     Dim MyT As OBRONO.一个棋盘类
 
-    ''' <summary>
-    ''' The points chosen so far.
-    ''' </summary>
     Dim MyJd As New OBRONO.纯棋串
     Dim My笑脸P As New Point(0, 0)
     Dim MyZz As Integer
@@ -25,10 +22,11 @@ Public Class Form选择题示范
     ''' <summary>
     ''' Clicks are ignored in mode 4. In modes 2 and 3, the next click restarts the problem.
     ''' </summary>
-    Dim MyMode As Integer = 1 '1 为正常可以选择，2为胜利画面播完了 3 失败画面播完了，4 播放动画
+    Dim MyMode As Integer = 1 '1 为正常可以下棋，2为胜利画面播完了 3 失败画面播完了，4 播放动画
 
     ''' <summary>
     ''' Divides 85% of the screen height by the longer side of the shown window, counted in points.
+    ''' For example, 1080 * 0.85 / 10 points = 92 pixels per point.
     ''' </summary>
     Private Function 自动确定棋子像素() As Integer
 
@@ -40,14 +38,14 @@ Public Class Form选择题示范
         自动确定棋子像素 = CInt(Yu.YuClass.全局变量Screen.Y * 0.85 / 自动确定棋子像素)
     End Function
 
-    Private Sub Form选择题示范_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form死活题示范_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         界面准备()
-        重来_选择()
+        重来_死活()
     End Sub
 
     ''' <summary>
     ''' The board image is cloned before the animation starts, so every frame is drawn over a clean
-    ''' board. A click in mode 2 or 3 restores this clone without the overlay.
+    ''' board. A click in mode 2 restores this clone without the overlay.
     ''' </summary>
     Sub 播放胜利()
         MyZz = -1
@@ -60,6 +58,7 @@ Public Class Form选择题示范
         MyZz = -1
         MyPic备份 = DirectCast(PictureBox1.Image.Clone(), Bitmap)
         MyMode = 4
+
         Timer2.Start()
     End Sub
 
@@ -70,7 +69,6 @@ Public Class Form选择题示范
         MyT = T
         ShowDialog()
     End Sub
-
     Private Sub 界面准备()
 
         My棋盘大小 = CUInt(MyT.Size)
@@ -97,9 +95,9 @@ Public Class Form选择题示范
 
         Location = Yu.YuClass.定位在屏幕中央(Width, Height)
 
-        ' Sits horizontally centred over Form讲义演示_'s picture box, as the life-and-death window
-        ' does.
-        Left = CInt(My.Forms.Form讲义演示_.PictureBox1.Left + (My.Forms.Form讲义演示_.PictureBox1.Width - Width) / 2 + My.Forms.Form讲义演示_.Left)
+        ' After centring on the screen, the form is moved so it sits horizontally centred over
+        ' Form讲义演示's picture box.
+        Left = CInt(My.Forms.Form讲义演示.PictureBox1.Left + (My.Forms.Form讲义演示.PictureBox1.Width - Width) / 2 + My.Forms.Form讲义演示.Left)
     End Sub
 
     ''' <summary>
@@ -107,7 +105,7 @@ Public Class Form选择题示范
     ''' cleared before the new value is drawn on it.
     ''' </summary>
     Private Sub 重画(ByVal kgg(,) As Integer)
-        ' Working on a separate copy lets 重画(My备份G) still find changes, namely the face cells
+        ' Working on a separate copy lets 重画(My备份G) still find changes, namely the smiley cells
         ' set by 笑脸替换.
         Dim bin(19, 19) As Integer
         笑脸替换(bin, kgg)
@@ -116,8 +114,10 @@ Public Class Form选择题示范
         Dim i As Integer
         Dim j As Integer
         For i = 1 To 19
-            For j = 1 To 19
+            For j = 1 To 19 '缺棋段时重画
+
                 If Is界内(i, j) And My备份G(i, j) <> bin(i, j) Then
+
                     If My备份G(i, j) <> 0 Then
                         MyQP.画一子(New Point(i, j), g, 0)
                     End If
@@ -127,9 +127,13 @@ Public Class Form选择题示范
             Next
         Next
 
+        g.Dispose()
         PictureBox1.Refresh()
     End Sub
 
+    ''' <summary>
+    ''' Both bounds are inclusive.
+    ''' </summary>
     Private Function Is界内(ByVal xi As Integer, ByVal yi As Integer) As Boolean
         If xi < My起点.X Then Return False
         If xi > My终点.X Then Return False
@@ -138,8 +142,21 @@ Public Class Form选择题示范
         Return True
     End Function
 
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+
+    End Sub
+
+    Private Sub PictureBox1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PictureBox1.KeyDown
+
+    End Sub
+
+    Private Sub PictureBox1_LocationChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.LocationChanged
+
+    End Sub
+
     Private Sub 失败()
-        ' The pair of faces for a failure is the reverse of the pair for a win.
+        ' The pair of faces for a failure is the reverse of the pair for a win, and HB decides
+        ' which side gets which.
         If MyT.HB = 1 Then
             My笑脸P.X = 3
             My笑脸P.Y = 1
@@ -148,35 +165,25 @@ Public Class Form选择题示范
             My笑脸P.Y = 3
         End If
         重画(My备份G)
+
+        MyJd.Zs = 0
 
         Yu.动画音效.播放失败()
         播放失败()
+
     End Sub
-
-    Private Sub 胜利()
-        If MyT.HB = 1 Then
-            My笑脸P.X = 1
-            My笑脸P.Y = 3
-        Else
-            My笑脸P.X = 3
-            My笑脸P.Y = 1
-        End If
-        重画(My备份G)
-
-        Yu.动画音效.播放胜利()
-        播放胜利()
-    End Sub
-
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
 
         If MyMode = 4 Then
+
             Exit Sub
         End If
         If MyMode <> 1 Then
+
             ' Puts back the board as it was before the animation overlay.
             PictureBox1.Image = MyPic备份
             My笑脸P = New Point(0, 0)
-            重来_选择()
+            重来_死活()
             MyMode = 1
             Exit Sub
         End If
@@ -184,53 +191,97 @@ Public Class Form选择题示范
         Dim P As New Point
         P = MyQP.切割像素Point全像素Point(New Point(e.X, e.Y))
         Dim Pgg As Point = MyQP.像素PointTo棋盘Point(P)
-        ' Only the marked points count, each once.
-        If Not MyT.选择解答.is正解误解(Pgg.X, Pgg.Y) Then Exit Sub
-        If MyJd.IsHave(Pgg.X, Pgg.Y) Then Exit Sub
-
-        MyJd.添加(Pgg.X, Pgg.Y)
-        列表_选择()
-        Select Case MyT.选择解答.匹配解答OK(MyJd)
-            Case -1
+        ' Clicks on occupied points do nothing.
+        If My备份G(Pgg.X, Pgg.Y) = 0 Then
+            MyJd.添加(Pgg.X, Pgg.Y)
+            列表_死活()
+            Dim m As Integer = MyT.死活解答.匹配解答(MyJd)
+            ' A result of 0 means no stored solution begins with this move sequence.
+            If m = 0 Then
                 失败()
-            Case 1
-                胜利()
-        End Select
+                Exit Sub
+            End If
+            ' The learner's move completed the matched solution, so this is a win.
+            If MyT.死活解答.解答(m).Zs = MyJd.Zs Then
+                If MyT.HB = 1 Then
+                    My笑脸P.X = 1
+                    My笑脸P.Y = 3
+                Else
+                    My笑脸P.X = 3
+                    My笑脸P.Y = 1
+                End If
+                重画(My备份G)
+
+                MyJd.Zs = 0
+                Yu.动画音效.播放胜利()
+                播放胜利()
+
+                Exit Sub
+            End If
+
+            ' The computer answers with the next move of the matched solution.
+            Dim mZs As Integer
+            mZs = MyJd.Zs + 1
+            Dim xi As Integer = MyT.死活解答.解答(m).X(mZs)
+            Dim yi As Integer = MyT.死活解答.解答(m).Y(mZs)
+            MyJd.添加(xi, yi)
+            列表_死活()
+            ' If the computer's reply ends the solution, the learner has failed.
+            If MyT.死活解答.解答(m).Zs = mZs Then
+                失败()
+            End If
+
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' With zero moves, 带回棋盘Kgg_采用传入棋串 gives back the starting position.
+    ''' </summary>
+    Private Sub 重来_死活()
+
+        MyJd.Zs = 0
+        Dim kgg(19, 19) As Integer
+        MyT.带回棋盘Kgg_采用传入棋串(MyJd, kgg)
+        重画(kgg)
+
 
     End Sub
 
-    Private Sub 重来_选择()
-        MyJd = New OBRONO.纯棋串
-        Dim kgg(19, 19) As Integer
-        MyT.带回选择出题棋盘(kgg)
-        重画(kgg)
-    End Sub
+    Private Sub 列表_死活()
 
-    Private Sub 列表_选择()
         Dim kgg(19, 19) As Integer
-        MyT.带回选择做题时部分正解棋盘(MyJd, kgg)
+        MyT.带回棋盘Kgg_采用传入棋串(MyJd, kgg)
         重画(kgg)
+
     End Sub
 
     Sub 笑脸替换(ByVal Kgg(,) As Integer, ByVal OldG(,) As Integer)
 
         Dim i As Integer
         Dim j As Integer
+        ' Only the 1..Size square is copied, so cells beyond Size stay 0.
         For i = 1 To MyT.Size
             For j = 1 To MyT.Size
                 Kgg(i, j) = OldG(i, j)
             Next
         Next
 
-        ' Plain stones of QP(3) and QP(4) become faces; answer points keep their marks.
-        For x As Integer = 1 To MyT.QP(3).Zs
-            If Kgg(MyT.QP(3).X(x), MyT.QP(3).Y(x)) = -99 Then
+        Dim iZs As Integer
+
+        iZs = MyT.QP(3).Zs
+
+        For x As Integer = 1 To iZs
+            ' Only cells in QP(3) and QP(4) holding values below -90 are turned into faces. QP(3)
+            ' is drawn with colour 1 and My笑脸P.X, and QP(4) with colour -1 and My笑脸P.Y.
+            If Kgg(MyT.QP(3).X(x), MyT.QP(3).Y(x)) < -90 Then
                 Kgg(MyT.QP(3).X(x), MyT.QP(3).Y(x)) = CInt(MyT.计算笑脸数值(1, My笑脸P.X))
             End If
         Next
 
-        For x As Integer = 1 To MyT.QP(4).Zs
-            If Kgg(MyT.QP(4).X(x), MyT.QP(4).Y(x)) = -100 Then
+        iZs = MyT.QP(4).Zs
+
+        For x As Integer = 1 To iZs
+            If Kgg(MyT.QP(4).X(x), MyT.QP(4).Y(x)) < -90 Then
                 Kgg(MyT.QP(4).X(x), MyT.QP(4).Y(x)) = CInt(MyT.计算笑脸数值(-1, My笑脸P.Y))
             End If
         Next
@@ -240,7 +291,8 @@ Public Class Form选择题示范
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         MyZz += 1
 
-        ' Frames 0 to 9, ten frames at 200 ms, before mode 2 is set.
+        ' MyZz starts at -1, so frames 0 to 9 are shown. That is ten frames at 200 ms, about 2 s,
+        ' before mode 2 is set.
         If MyZz > 9 Then
             Timer1.Stop()
             MyMode = 2
@@ -253,19 +305,23 @@ Public Class Form选择题示范
             Dim Bmp As New Bitmap(sFn.Replace("\", "/"))
 
             Dim iX, iY As Double
+            ' Centres the frame. For example, a 400-pixel box with a 100-pixel frame gives x =
+            ' 150.
             iX = (PictureBox1.Width - Bmp.Width) * 0.5
             iY = (PictureBox1.Height - Bmp.Height) * 0.5
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
             g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
+
         End If
 
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+
         MyZz += 1
 
-        ' Frames 0 to 5, six frames at 200 ms, before mode 3 is set.
+        ' Frames 0 to 5 are shown, six frames at 200 ms, before mode 3 is set.
         If MyZz > 5 Then
             Timer2.Stop()
             MyMode = 3
@@ -283,7 +339,13 @@ Public Class Form选择题示范
             g.DrawImage(Bmp, New Rectangle(CInt(iX), CInt(iY), Bmp.Width, Bmp.Height), New Rectangle(0, 0, Bmp.Width, Bmp.Height), GraphicsUnit.Pixel)
             g.Dispose() : Bmp.Dispose()
             PictureBox1.Refresh()
+
         End If
+
+    End Sub
+
+    Private Sub PictureBox确定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
 
     End Sub
 

@@ -781,7 +781,7 @@ Partial Public Class Form讲义题输入
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         保存页()
-        My.Forms.Form讲义演示_.开始(MyQj.当前题存储号)
+        My.Forms.Form讲义演示.开始(MyQj.当前题存储号)
     End Sub
 
     Private Sub PictureBox棋3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox棋3.Click

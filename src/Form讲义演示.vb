@@ -1,4 +1,4 @@
-Public Class Form讲义演示_
+Public Class Form讲义演示
     Dim Myzz As Integer = 0
     Dim MyZZZ As Integer = 0
     Dim MyX As Integer
@@ -14,13 +14,13 @@ Public Class Form讲义演示_
     Dim My上一步 As Rectangle = New Rectangle(54, 800, 90, 90)
     Dim MyIsTime As Boolean = False
     Dim Is整页 As Boolean = True
-    Private Sub Form讲义演示__KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub Form讲义演示_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub Form讲义演示__KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub Form讲义演示_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Space or "." goes forward, "," goes back, and M switches between layer and page mode.
         If e.KeyChar = Chr(32) Or e.KeyChar = Chr(46) Then 'Chr(46)= "." Chr(32)=空格
             继续()
@@ -34,7 +34,7 @@ Public Class Form讲义演示_
         End If
     End Sub
 
-    Private Sub Form讲义演示__Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form讲义演示_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is kept at 16:9 and fits inside the screen. For example, a 1280 by 1024 screen
         ' has a ratio of 1.25, below 16/9, so the form becomes 1280 by 720.
         If Yu.YuClass.全局变量Screen.X / Yu.YuClass.全局变量Screen.Y < 16 / 9 Then
@@ -77,7 +77,7 @@ Public Class Form讲义演示_
     End Sub
 
 
-    Private Sub Form讲义演示__MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
+    Private Sub Form讲义演示_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         ' Mouse positions are scaled into a fixed 1680 by 945 space so the hot rectangles above
         ' keep working at any form size. For example, on a 1920 by 1080 form a click at (960, 540)
         ' becomes (840, 472).

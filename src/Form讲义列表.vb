@@ -209,7 +209,7 @@ Public Class Form讲义列表
             ' List rows are 0-based while the collection is 1-based.
             MyQj.当前库_ = 下载读出(H + 1)
             If MyQj.当前库_.Z总数 = 0 Then GetMsg("空题无法显示！", 0) : Exit Sub
-            Form讲义演示_.开始(1)
+            Form讲义演示.开始(1)
             Exit Sub
         End If
     End Sub
