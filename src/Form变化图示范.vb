@@ -39,7 +39,7 @@ Public Class Form变化图示范
         MySize = 自动确定棋子像素()
         Dim MyNB As New Bitmap(My.Resources.Resources.bb0)
 
-        Me.PictureBox1.Image = Tu.Module1.放大方形体宽(Tu.Module1.放大方形体高(MyNB, MySize * 20), MySize * 20)
+        Me.PictureBox1.Image = Tu.图片处理.放大方形体宽(Tu.图片处理.放大方形体高(MyNB, MySize * 20), MySize * 20)
         MyNB.Dispose()
 
 

@@ -2,7 +2,7 @@ Imports 讲义输入.Yu.YuClass
 Imports System.Drawing.Bitmap
 Imports System.Drawing
 Imports System.Math
-Imports 讲义输入.Tu.Module1
+Imports 讲义输入.Tu.图片处理
 Public Class Form死活解答输入
 
     Private MySize As UInteger

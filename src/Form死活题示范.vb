@@ -80,7 +80,7 @@ Public Class Form死活题示范
         Dim bmp As New Bitmap(My.Resources.bb0)
 
         ' Both sides of the board image are scaled to 20 points' worth of pixels.
-        PictureBox1.Image = Tu.Module1.放大方形体宽(Tu.Module1.放大方形体高(bmp, CInt(MySize * 20)), CInt(MySize * 20))
+        PictureBox1.Image = Tu.图片处理.放大方形体宽(Tu.图片处理.放大方形体高(bmp, CInt(MySize * 20)), CInt(MySize * 20))
 
         MyQP = New OBRONO.F棋盘(CInt(MySize), CInt(My棋盘大小), My起点, My终点)
         MyQP.is电脑屏幕 = True

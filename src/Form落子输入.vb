@@ -32,7 +32,7 @@ Public Class Form落子输入
 
         Dim 添加图 As New System.Drawing.Bitmap(My.Resources.bb0)
         ' Board image is 20 cells square, e.g. 48 * 20 = 960 pixels.
-        Me.PictureBox1.Image = Tu.Module1.放大方形体宽(Tu.Module1.放大方形体高(添加图, MySize * 20), MySize * 20)
+        Me.PictureBox1.Image = Tu.图片处理.放大方形体宽(Tu.图片处理.放大方形体高(添加图, MySize * 20), MySize * 20)
         '+++++++++++++++++++++++++++++++++++++++++++
         MyQP = New OBRONO.F棋盘(MySize, My棋盘大小, My起点, My终点)
         MyQP.is电脑屏幕 = True

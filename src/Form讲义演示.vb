@@ -4,8 +4,8 @@ Public Class Form讲义演示
     Dim MyX As Integer
     Dim MyT As SH.讲义题
     Dim MyH As Integer
-    Dim D开始P As Meltafen.PSingLe
-    Dim D终点P As Meltafen.PSingLe
+    Dim D开始P As PointF
+    Dim D终点P As PointF
     Dim D进入方式 As Integer
     Dim DPic As PictureBox
     Dim My退出 As Rectangle = New Rectangle(54, 26, 80, 60)

@@ -1,6 +1,6 @@
 Imports 讲义输入.Yu.YuClass
 Imports System.Drawing
-Imports 讲义输入.Tu.Module1
+Imports 讲义输入.Tu.图片处理
 ''' <summary>
 ''' Lets a teacher mark the right and the wrong points of a choice problem on a board. A click on
 ''' an unmarked point adds it to the kind chosen with the radio buttons, a click on a marked point

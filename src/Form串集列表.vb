@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 
-Public Class Form6
+Public Class Form串集列表
 
-    Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form串集列表_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     End Sub
     ''' <summary>
     ''' Lists strings 1 to 串zs, each after its index padded to 4 characters, then shows the list

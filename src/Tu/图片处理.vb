@@ -1,5 +1,5 @@
 Namespace Tu
-Module Module1
+Module 图片处理
     ''' <summary>
     ''' Copies the pp-sized region whose top-left corner is p into a new bitmap.
     ''' </summary>

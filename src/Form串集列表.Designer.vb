@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form6
+Partial Class Form串集列表
     Inherits System.Windows.Forms.Form
 
     'Form 重写 Dispose，以清理组件列表。
@@ -36,14 +36,14 @@ Partial Class Form6
         Me.ListBox1.Size = New System.Drawing.Size(1564, 544)
         Me.ListBox1.TabIndex = 1
         '
-        'Form6
+        'Form串集列表
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.BurlyWood
         Me.ClientSize = New System.Drawing.Size(1691, 630)
         Me.Controls.Add(Me.ListBox1)
-        Me.Name = "Form6"
+        Me.Name = "Form串集列表"
         Me.Text = "Form6"
         Me.ResumeLayout(False)
 
