@@ -1,13 +1,13 @@
 Imports System.Reflection
 
-' J15 (choice answers in Form选择解答输入) and J11 (Form选择题示范), driven through the forms'
+' Choice answers entered in Form选择解答输入 and played in Form选择题示范, driven through the forms'
 ' own mouse handlers while their modal windows are open.
 <Collection("程序")>
 Public Class ChoiceTests
-    ' J15: right points on a stone and on an empty point, a wrong one, and one marked then
+    ' Right points on a stone and on an empty point, a wrong one, and one marked then
     ' unmarked, are kept by the page; opening and closing without a click changes nothing.
     <Fact>
-    Public Sub J15_选择解答输入()
+    Public Sub 选择解答输入()
         Dim T As New SH.讲义题
         Dim Q As OBRONO.一个棋盘类 = T.棋(1)
         Q.添加一子(3, 3, -99)
@@ -33,10 +33,10 @@ Public Class ChoiceTests
         Assert.False(改了)
     End Sub
 
-    ' J11: a wrong point fails, the next click starts again, one right point of two goes on and
+    ' A wrong point fails, the next click starts again, one right point of two goes on and
     ' both win; each ending plays its animation to the end.
     <Fact>
-    Public Sub J11_选择题示范()
+    Public Sub 选择题示范()
         Dim Q As New OBRONO.一个棋盘类
         Q.添加一子(3, 3, -99)
         Q.选择解答.正解.添加(3, 3)

@@ -3,10 +3,10 @@ Imports System.IO
 
 <Collection("程序")>
 Public Class 列表Tests
-    ' J1: the real part.exe with a 10-character code asks the server for the list of 9999999990;
+    ' The real part.exe with a 10-character code asks the server for the list of 9999999990;
     ' with another length it ends by itself, having asked nothing.
     <Fact>
-    Public Sub J1_启动()
+    Public Sub 启动()
         Dim N As Integer = 程序环境.请求.Count
         Dim P As Process = 启动("12345")
         Assert.True(P.WaitForExit(20000))
@@ -26,10 +26,10 @@ Public Class 列表Tests
         Return Process.Start(I)
     End Function
 
-    ' J2 and J3 through Form讲义列表: the labels switch between the server's collections, and the
+    ' Through Form讲义列表: the labels switch between the server's collections, and the
     ' 新建 area adds a lecture only with the right.
     <Fact>
-    Public Sub J2_J3_分类与新建()
+    Public Sub 分类与新建()
         Dim 库集 As New SH.网络讲义库集合("9999999991")
         库集.申请添加()
         Amain.MyQj.全局机构 = "1234567890"

@@ -1,14 +1,14 @@
 Imports System.Reflection
 Imports 讲义输入.OBRONO
 
-' J8-J10: a board clicked in the presenter, its toolbar button, and clicks in the window it opens;
+' A board clicked in the presenter, its toolbar button, and clicks in the window it opens;
 ' what that window shows is read back from its board (My备份G).
 <Collection("程序")>
 Public Class 演示Tests
-    ' J8: free play keeps the board's size and shows its numbered move as a stone, the other side
+    ' Free play keeps the board's size and shows its numbered move as a stone, the other side
     ' to play; the learner's moves and a take-back go on a copy, the lecture's board stays as it was.
     <Fact>
-    Public Sub J8_摆变化()
+    Public Sub 摆变化()
         Dim B As New 一个棋盘类
         B.Size = 13 : B.结束P = New Point(13, 13)
         B.添加一子(3, 3, -99) : B.添加一子(12, 12, -100) : B.添加一子(4, 4, 10001)
@@ -22,10 +22,10 @@ Public Class 演示Tests
         Assert.Equal(原, 后.MeToStr())
     End Sub
 
-    ' J9: the variation steps forward by left clicks up to its last move, back by a right click,
+    ' The variation steps forward by left clicks up to its last move, back by a right click,
     ' and the toolbar's first button goes back to the start.
     <Fact>
-    Public Sub J9_变化图()
+    Public Sub 变化图()
         Dim B As New 一个棋盘类, 记 As New List(Of Integer)
         B.添加一子(3, 3, -99)
         B.QP(1).添加(4, 4) : B.QP(1).添加(5, 4) : B.QP(1).添加(4, 5)
@@ -41,10 +41,10 @@ Public Class 演示Tests
         Assert.Equal({1, 1002, 0, 0, 0, -99}, 记)
     End Sub
 
-    ' J10: the first move of the right line gets the computer's reply, the last one wins: smiling
+    ' The first move of the right line gets the computer's reply, the last one wins: smiling
     ' black, crying white, and the win animation runs to its end.
     <Fact>
-    Public Sub J10_解死活题()
+    Public Sub 解死活题()
         Dim 记 As New List(Of Integer)
         演示(死活题(), "解死活题", GetType(Form死活题示范), Sub(F)
             Dim G(,) As Integer = 取(F, "My备份G")
@@ -56,11 +56,11 @@ Public Class 演示Tests
         Assert.Equal({1002, 2, -55, -60, 3}, 记)
     End Sub
 
-    ' J10's rules: a move no solution starts with fails (faces reversed, fail animation), clicks
+    ' The rules: a move no solution starts with fails (faces reversed, fail animation), clicks
     ' during an animation do nothing, the next click starts again, and a stored line that ends on
     ' the computer's reply fails too.
     <Fact>
-    Public Sub J10_死活规则()
+    Public Sub 死活规则()
         Dim 记 As New List(Of Integer)
         Using A As New 应答器(GetType(Form死活题示范), Sub(F)
             Dim G(,) As Integer = 取(F, "My备份G")

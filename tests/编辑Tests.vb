@@ -2,15 +2,16 @@ Imports System.IO
 Imports System.Reflection
 Imports 讲义输入.SH
 
-' The editor Form讲义题输入 (J12, J13, J16, J17), driven through its own handlers.
+' The editor Form讲义题输入 (pages, text and picture layers, the hidden library), driven through its
+' own handlers.
 <Collection("程序")>
 Public Class 编辑Tests
     Shared ReadOnly 左键 As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
     Shared ReadOnly 右键 As New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)
 
-    ' J12: copy into and paste from the hidden library, new page, 页-- / 页++ / jump, delete page.
+    ' Copy into and paste from the hidden library, new page, 页-- / 页++ / jump, delete page.
     <Fact>
-    Public Sub J12_页()
+    Public Sub 页操作()
         Dim 隐 As New 讲义库 : Amain.MyQj.隐形库 = 隐 : Amain.MyQjF.隐形图ZZ = 1
         Using F = 打开(), A As New 应答器, I As New 输入应答("1")
             Dim 库 = Amain.MyQj.当前库_
@@ -38,9 +39,9 @@ Public Class 编辑Tests
         End Using
     End Sub
 
-    ' J12: 起步层, 演示 from the current page (saved first), 标题 with key C writing res/aa.jyk.
+    ' 起步层, 演示 from the current page (saved first), 标题 with key C writing res/aa.jyk.
     <Fact>
-    Public Sub J12_起步层_演示_标题()
+    Public Sub 起步层_演示_标题()
         Dim aa = Path.Combine(程序环境.目录, "res", "aa.jyk")
         File.Delete(aa)
         Using F = 打开(一页("一", 2), 一页("二", 2)), I As New 输入应答("2")
@@ -66,9 +67,9 @@ Public Class 编辑Tests
         End Using
     End Sub
 
-    ' J13: add, edit by double click (# refused), entry mode and its preview, layer order, delete.
+    ' Add, edit by double click (# refused), entry mode and its preview, layer order, delete.
     <Fact>
-    Public Sub J13_文字层()
+    Public Sub 文字层()
         Using F = 打开()
             点(F, "ToolStripMenuItem28_Click")
             Using A As New 应答器, I As New 输入应答("一#二", "黑先")
@@ -101,10 +102,10 @@ Public Class 编辑Tests
         End Using
     End Sub
 
-    ' J16: add a picture layer, double click: the picker imports a JPEG into res/ (found again by the
+    ' Add a picture layer, double click: the picker imports a JPEG into res/ (found again by the
     ' start-up load) and picks it; size.
     <Fact>
-    Public Sub J16_图片层()
+    Public Sub 图片层()
         Dim 源 = Path.Combine(Path.GetTempPath(), "导入.1.jpg")
         Using B As New Bitmap(30, 20) : B.Save(源, Imaging.ImageFormat.Jpeg) : End Using
         Dim N = Amain.MyQj.图片集P.图片Zs + 1
@@ -133,9 +134,9 @@ Public Class 编辑Tests
         End Try
     End Sub
 
-    ' J17: through 粘贴页: page on by threes, delete an entry (right click), pick; then clear.
+    ' Through 粘贴页: page on by threes, delete an entry (right click), pick; then clear.
     <Fact>
-    Public Sub J17_隐形库()
+    Public Sub 隐形库()
         Dim 隐 As New 讲义库
         For i = 1 To 5 : 隐.添加(一页("页" & i)) : Next
         Amain.MyQj.隐形库 = 隐 : Amain.MyQjF.隐形图ZZ = 1

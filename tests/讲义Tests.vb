@@ -2,13 +2,14 @@ Imports System.IO
 Imports System.Reflection
 Imports 讲义输入.SH
 
-' J4-J7 through the menu and keys of Form讲义列表, each on a collection code of its own (mode 3).
+' Editing, deleting, presenting and exporting a lecture through the menu and keys of Form讲义列表,
+' each on a collection code of its own (mode 3).
 <Collection("程序")>
 Public Class 讲义Tests
-    ' J4: 编辑 on row 2 opens the editor on lecture 2; a text layer added there and the exit area
+    ' 编辑 on row 2 opens the editor on lecture 2; a text layer added there and the exit area
     ' store the page and upload lecture 2, to slot 2 only.
     <Fact>
-    Public Sub J4_编辑()
+    Public Sub 编辑()
         Dim F As Form讲义列表 = 列表于("4444444441", 0, "甲", "乙")
         F.ListBox1.SelectedIndex = 1
         Dim N As Integer = 程序环境.请求.Count
@@ -30,11 +31,11 @@ Public Class 讲义Tests
         F.Dispose()
     End Sub
 
-    ' J5: 删除 of row 2, chosen from the menu that a click opens (Mono follows the mouse-up with a
+    ' 删除 of row 2, chosen from the menu that a click opens (Mono follows the mouse-up with a
     ' move at the same point, which must leave it open), confirmed: lecture 3 moves up to slot 2
     ' and slot 3 goes.
     <Fact>
-    Public Sub J5_删除()
+    Public Sub 删除()
         Dim F As Form讲义列表 = 列表于("4444444442", 0, "甲", "乙", "丙")
         F.ListBox1.SelectedIndex = 1
         Dim 点 = F.ListBox1.PointToClient(Control.MousePosition)
@@ -53,11 +54,11 @@ Public Class 讲义Tests
         F.Dispose()
     End Sub
 
-    ' J6: 演示 opens the presenter at page 1 showing the whole page; space and "." go forward, ","
+    ' 演示 opens the presenter at page 1 showing the whole page; space and "." go forward, ","
     ' back, M turns to a layer at a time and back; Esc closes it, the exit area too; an empty
     ' lecture only says so.
     <Fact>
-    Public Sub J6_演示()
+    Public Sub 演示()
         Dim F As Form讲义列表 = 列表于("4444444443", 2, "甲")
         Call New 网络讲义库集合("4444444443").申请添加()
         F.列表()
@@ -113,9 +114,9 @@ Public Class 讲义Tests
         Assert.True(画 > 0)
     End Sub
 
-    ' J7: key K writes every lecture of the shown collection, in order, to res/MyCs.jyk.
+    ' Key K writes every lecture of the shown collection, in order, to res/MyCs.jyk.
     <Fact>
-    Public Sub J7_导出()
+    Public Sub 导出()
         Dim F As Form讲义列表 = 列表于("4444444444", 1, "甲", "乙")
         File.Delete(Path.Combine(程序环境.目录, "res", "MyCs.jyk"))
         Using A As New 应答器

@@ -1,10 +1,11 @@
-' J14 and J15 through 一个棋盘类 as the editor drives it, then the board rules under them.
+' Boards saved and read back, variations and answers, through 一个棋盘类 as the editor drives it;
+' then the board rules under them.
 <Collection("程序")>
 Public Class 棋盘Tests
-    ' J14: stones, a letter and numbered moves put on with 添加一子, and a life-and-death answer
+    ' Stones, a letter and numbered moves put on with 添加一子, and a life-and-death answer
     ' of 50 moves, come back the same through the string of a 讲义题.
     <Fact>
-    Public Sub J14_存盘往返()
+    Public Sub 存盘往返()
         Dim T As New SH.讲义题
         Dim Q As OBRONO.一个棋盘类 = T.棋(1)
         Q.Size = 19
@@ -46,10 +47,10 @@ Public Class 棋盘Tests
         End Using
     End Sub
 
-    ' J15: moves entered as 落子输入 does (a take-back is Zs -= 1) replay with the captured pair
+    ' Moves entered as 落子输入 does (a take-back is Zs -= 1) replay with the captured pair
     ' gone, and a life-and-death answer matches only the moves it holds.
     <Fact>
-    Public Sub J15_变化与死活()
+    Public Sub 变化与死活()
         Dim Q As New OBRONO.一个棋盘类
         Q.添加一子(1, 1, -100)
         Q.添加一子(2, 1, -100)
