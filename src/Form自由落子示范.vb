@@ -93,7 +93,7 @@ Public Class Form自由落子示范
         PictureBox1.Refresh()
         Dim lc As Integer
         lc = PictureBox1.Height + 35
-        Size = CType(New Point(PictureBox1.Width + 20, lc), Size)
+        Size = New Size(PictureBox1.Width + 20, lc)
         PictureBox1.Location = New Point(0, 0)
 
         Location = Yu.YuClass.定位在屏幕中央(Width, Height)

@@ -533,7 +533,7 @@ Partial Public Class Form讲义题输入
         Dim zz As 讲义输入.SH.讲义文字串类, MyZs As String
         zz = MyQj.当前题_.串(My当前P.Y)
 
-        MyZs = InputBox("请输入字体大小（8-47）", "建议12-30", CStr(CInt(zz.字体大小)))
+        MyZs = InputBox("请输入字体大小（8-47）", "建议12-30", CStr(zz.字体大小))
         ' Val gives 0 for Cancel or non-numeric input, so such input is rejected along with sizes
         ' outside 8 to 47.
         If Val(MyZs) < 8 Or Val(MyZs) > 47 Then Exit Sub

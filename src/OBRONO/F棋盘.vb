@@ -948,16 +948,13 @@ Namespace OBRONO
         Public Function 像素PointX加(ByVal p As Point, ByVal S As Single) As Point
             ' Offsets are in cells, so S=0.5 moves half a cell. The result is rounded to whole
             ' pixels.
-            Dim gwz As Point = New Point(p.X + Ge * S, p.Y)
-            Return gwz
+            Return New Point(p.X + Ge * S, p.Y)
         End Function
         Public Function 像素PointY加(ByVal p As Point, ByVal S As Single) As Point
-            Dim gwz As Point = New Point(p.X, p.Y + Ge * S)
-            Return gwz
+            Return New Point(p.X, p.Y + Ge * S)
         End Function
         Public Function 像素PointXY加(ByVal p As Point, ByVal SX As Single, ByVal SY As Single) As Point
-            Dim gwz As Point = New Point(p.X + Ge * SX, p.Y + Ge * SY)
-            Return gwz
+            Return New Point(p.X + Ge * SX, p.Y + Ge * SY)
         End Function
 
         Public Function GetZsize() As Integer

@@ -32,7 +32,7 @@ Public Class 网络讲义库集合
         Dim Has(500) As String
         Dim H As Int32
         For H = 1 To ZS
-            Dim I As Int32 = CInt(Microsoft.VisualBasic.Str(Mid(ls(H), 1, 3)))
+            Dim I As Int32 = CInt(Mid(ls(H), 1, 3))
             If I >= 0 AndAlso I <= UBound(Has) Then
                 Has(I) = 目录串TO串(ls(H), L)
             End If
