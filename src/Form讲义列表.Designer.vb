@@ -28,7 +28,7 @@ Partial Class Form讲义列表
         Me.ContextMenuStrip1 = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.演示ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.编辑ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GdfgToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.删除ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Label机构 = New System.Windows.Forms.Label()
         Me.Label幼儿 = New System.Windows.Forms.Label()
         Me.Label少儿 = New System.Windows.Forms.Label()
@@ -50,7 +50,7 @@ Partial Class Form讲义列表
         '
         Me.ContextMenuStrip1.Font = New System.Drawing.Font("楷体", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.ContextMenuStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.演示ToolStripMenuItem, Me.编辑ToolStripMenuItem, Me.GdfgToolStripMenuItem})
+        Me.ContextMenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.演示ToolStripMenuItem, Me.编辑ToolStripMenuItem, Me.删除ToolStripMenuItem})
         Me.ContextMenuStrip1.Name = "ContextMenuStrip1"
         Me.ContextMenuStrip1.Size = New System.Drawing.Size(155, 106)
         '
@@ -68,12 +68,12 @@ Partial Class Form讲义列表
         Me.编辑ToolStripMenuItem.Size = New System.Drawing.Size(154, 34)
         Me.编辑ToolStripMenuItem.Text = "编辑"
         '
-        'GdfgToolStripMenuItem
+        '删除ToolStripMenuItem
         '
-        Me.GdfgToolStripMenuItem.Image = CType(resources.GetObject("GdfgToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.GdfgToolStripMenuItem.Name = "GdfgToolStripMenuItem"
-        Me.GdfgToolStripMenuItem.Size = New System.Drawing.Size(154, 34)
-        Me.GdfgToolStripMenuItem.Text = "删除"
+        Me.删除ToolStripMenuItem.Image = CType(resources.GetObject("删除ToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.删除ToolStripMenuItem.Name = "删除ToolStripMenuItem"
+        Me.删除ToolStripMenuItem.Size = New System.Drawing.Size(154, 34)
+        Me.删除ToolStripMenuItem.Text = "删除"
         '
         'Label机构
         '
@@ -139,7 +139,7 @@ Partial Class Form讲义列表
     End Sub
     Friend WithEvents ListBox1 As ListBox
     Friend WithEvents ContextMenuStrip1 As ContextMenuStrip
-    Friend WithEvents GdfgToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 删除ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents 演示ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents 编辑ToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents Label机构 As Label

@@ -83,7 +83,7 @@ Public Class Form讲义列表
             MyQj.隐形库.写入文件(MyQjF.隐形库文件名)
         End If
         编辑ToolStripMenuItem.Visible = MyQjF.Is允许输入佳弈
-        GdfgToolStripMenuItem.Visible = MyQjF.Is允许输入佳弈
+        删除ToolStripMenuItem.Visible = MyQjF.Is允许输入佳弈
         Label机构.Visible = If(MyQjF.Is允许输入佳弈, False, True)
 
         Dim 文件名, 讲义库集Str As String
@@ -108,7 +108,7 @@ Public Class Form讲义列表
                 文件名 = MyQjF.文件目录 & "MyTT.Jyk"
                 讲义库集Str = MyQj.全局机构
                 编辑ToolStripMenuItem.Visible = True
-                GdfgToolStripMenuItem.Visible = True
+                删除ToolStripMenuItem.Visible = True
             Case Else         ' 默认常规讲义
                 Label机构.ForeColor = Color.White
                 Label幼儿.ForeColor = Color.White
@@ -239,7 +239,7 @@ Public Class Form讲义列表
         End If
     End Sub
 
-    Private Sub GdfgToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GdfgToolStripMenuItem.Click
+    Private Sub 删除ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 删除ToolStripMenuItem.Click
         Dim Xh = ListBox1.SelectedIndex
         If Xh = -1 Then Exit Sub
         If GetMsg("将删除一个讲义！", 1) = False Then Exit Sub
@@ -256,7 +256,7 @@ Public Class Form讲义列表
         列表()
     End Sub
 
-    Private Sub Label3_Click(sender As Object, e As EventArgs) Handles Label机构.Click
+    Private Sub Label机构_Click(sender As Object, e As EventArgs) Handles Label机构.Click
         ' Clicking the active category does not reload it.
         If MyQj.库集Mode = 3 Then Exit Sub
         MyQj.库集Mode = 3
@@ -272,7 +272,7 @@ Public Class Form讲义列表
     Private Sub Form讲义列表_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
     End Sub
 
-    Private Sub Label1_Click(sender As Object, e As EventArgs) Handles Label少儿.Click
+    Private Sub Label少儿_Click(sender As Object, e As EventArgs) Handles Label少儿.Click
         If MyQj.库集Mode = 2 Then Exit Sub
         MyQj.库集Mode = 2
         换讲义()

@@ -617,7 +617,7 @@ Partial Public Class Form讲义题输入
 
     End Sub
 
-    Private Sub ToolStripButton16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton无事.Click
+    Private Sub ToolStripButton无事_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton无事.Click
         My棋子状态 = 10000
         按钮颜色处理()
     End Sub

@@ -406,7 +406,7 @@ Partial Public Class Form讲义题输入
         由当前题开始()
     End Sub
 
-    Private Sub ToolStripLabel2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel编号.Click
+    Private Sub ToolStripLabel编号_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel编号.Click
         ' Edits are saved before the current page object is replaced by the jump target.
         If Is修改过 Then 保存页()    '自动保存
         Dim N As Integer = CInt(Val(InputBox("请选择跳转到？页（1-" & MyQj.当前库_.Z总数.ToString & ")")))

@@ -313,7 +313,7 @@ line:
         End If
     End Sub
 
-    Private Sub ToolStripButton3_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton删子.Click
+    Private Sub ToolStripButton删子_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton删子.Click
         My棋子状态 = 0
         按钮颜色处理()
     End Sub

@@ -38,7 +38,7 @@ Public Class 列表Tests
         Dim F As New Form讲义列表
         F.Show()
         Dim 幼儿 As Integer = F.ListBox1.Items.Count
-        程序环境.调用(F, "Label1_Click", F, EventArgs.Empty)
+        程序环境.调用(F, "Label少儿_Click", F, EventArgs.Empty)
         Assert.Equal("9999999991", Amain.MyQj.当前库集_.机构代码)
         Assert.Equal(库集.申请总数(), F.ListBox1.Items.Count)
 

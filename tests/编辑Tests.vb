@@ -24,7 +24,7 @@ Public Class 编辑Tests
             Assert.Equal({1, 2}, {号(), 页().层次zs})
             点(F, "ToolStripButton14_Click") ' 页++
             Assert.Equal({2, 0}, {号(), 页().层次zs})
-            点(F, "ToolStripLabel2_Click") ' jump to 1
+            点(F, "ToolStripLabel编号_Click") ' jump to 1
             Assert.Equal({1, 2}, {号(), 页().层次zs})
             Dim 页1 = 库.题J(1)
             Using B As New 应答器(GetType(Form隐形库挑选), Sub(x) 程序环境.调用(x, "Panel1_MouseDown", x, 左键))

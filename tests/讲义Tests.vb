@@ -44,7 +44,7 @@ Public Class 讲义Tests
         程序环境.调用(F, "ListBox1_MouseMove", F.ListBox1, E)
         Assert.True(F.ContextMenuStrip1.Visible)
         Using A As New 应答器
-            F.GdfgToolStripMenuItem.PerformClick()
+            F.删除ToolStripMenuItem.PerformClick()
             Assert.Equal(2, A.消息数)
         End Using
         Assert.Equal(2, New 网络讲义库集合("4444444442").申请总数())
