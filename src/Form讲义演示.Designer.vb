@@ -113,7 +113,7 @@ Partial Class Form讲义演示
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.KeyPreview = True
         Me.Name = "Form讲义演示"
-        Me.Text = "Form讲义演示"
+        Me.Text = "Form讲义演示_"
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ToolStrip3.ResumeLayout(False)
         Me.ToolStrip3.PerformLayout()
