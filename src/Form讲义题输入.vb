@@ -8,6 +8,11 @@ Partial Public Class Form讲义题输入
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' The size boxes answer the Click of the box they host (see Form讲义题输入_Load). Attached here,
+        ' once: Load runs again at every ShowDialog of this window.
+        AddHandler ToolStripTextBox1.TextBox.Click, AddressOf ToolStripTextBox1_Click
+        AddHandler ToolStripTextBox2.TextBox.Click, AddressOf ToolStripTextBox2_Click
+        AddHandler ToolStripTextBox像素.TextBox.Click, AddressOf ToolStripTextBox像素_Click
     End Sub
 
     'Form 重写 Dispose，以清理组件列表。

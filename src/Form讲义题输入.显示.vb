@@ -59,9 +59,6 @@ Partial Public Class Form讲义题输入
         For Each B In {ToolStripTextBox1, ToolStripTextBox2, ToolStripTextBox像素}
             If B.Width = 0 Then B.TextBox.MinimumSize = New Size(52, 0) : B.Owner.Width += 52
         Next
-        AddHandler ToolStripTextBox1.TextBox.Click, AddressOf ToolStripTextBox1_Click
-        AddHandler ToolStripTextBox2.TextBox.Click, AddressOf ToolStripTextBox2_Click
-        AddHandler ToolStripTextBox像素.TextBox.Click, AddressOf ToolStripTextBox像素_Click
         开始()
     End Sub
 #End Region

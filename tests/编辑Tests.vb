@@ -111,6 +111,7 @@ Public Class 编辑Tests
         Dim N = Amain.MyQj.图片集P.图片Zs + 1
         Try
             Using F = 打开()
+                点(F, "Form讲义题输入_Load") ' a second opening: one click still opens one box
                 点(F, "添加图片层ToolStripMenuItem_Click")
                 Dim 挑选 As Action(Of Form) = Sub(x)
                     点(x, "ToolStripButton2_Click") ' 导入
@@ -123,7 +124,7 @@ Public Class 编辑Tests
                 Assert.Equal(N, New Yu.图片集(Amain.MyQjF.文件目录).图片Zs)
                 ' The size box is wide enough to click, and 返回 stays on the toolbar beside it.
                 Assert.Equal({52, ToolStripItemPlacement.Main}, {F.ToolStripTextBox2.TextBox.Width, F.ToolStripButton24.Placement})
-                Using I As New 输入应答("50")
+                Using I As New 输入应答("50", "20")
                     程序环境.调用(F.ToolStripTextBox2.TextBox, "OnClick", EventArgs.Empty)
                 End Using
                 Dim 存 = New 讲义题(页().MeToStr).图(1)
